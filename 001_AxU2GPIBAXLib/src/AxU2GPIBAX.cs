@@ -889,6 +889,28 @@ namespace AxU2GPIBAXLib {
         }
 
         /// <summary>
+        /// Mono's AxHost hosts no ActiveX control: its CreateHandle throws NotSupportedException
+        /// and ConnectionPointCookie is not implemented. Here the control object is made from the
+        /// class registered under the control's ProgId, found through CreateObject, and the
+        /// multicaster is subscribed to its OnEventMsg. No window is made; the control is never
+        /// seen at run time.
+        /// </summary>
+        protected override void CreateHandle() {
+            if ((this.ocx == null)) {
+                this.ocx = ((U2GPIBAXLib._DU2GPIBAX)(Microsoft.VisualBasic.Interaction.CreateObject("U2GPIBAX.U2GPIBAXCtrl.1", "")));
+                this.eventMulticaster = new AxU2GPIBAXEventMulticaster(this);
+                ((U2GPIBAXLib.U2GPIBAX)(this.ocx)).add_OnEventMsg(this.eventMulticaster.OnEventMsg);
+            }
+        }
+
+        /// <summary>
+        /// Mono's AxHost throws NotImplementedException for any change of Visible; the control
+        /// has no window to show or hide.
+        /// </summary>
+        protected override void SetVisibleCore(bool value) {
+        }
+
+        /// <summary>
         /// Connects the control's outgoing _DU2GPIBAXEvents interface to the multicaster. The
         /// multicaster has to exist before the cookie, because the cookie registers that object
         /// with the control's connection point. If connecting fails the exception is discarded,

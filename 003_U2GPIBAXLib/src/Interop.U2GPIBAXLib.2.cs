@@ -341,6 +341,10 @@ namespace U2GPIBAXLib
 		[DispId(-552)]
 		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
 		public virtual extern void AboutBox();
+		[MethodImpl(MethodImplOptions.InternalCall)]
+		public virtual extern void add_OnEventMsg(_DU2GPIBAXEvents_OnEventMsgEventHandler value);
+		[MethodImpl(MethodImplOptions.InternalCall)]
+		public virtual extern void remove_OnEventMsg(_DU2GPIBAXEvents_OnEventMsgEventHandler value);
 		#endregion
 	}
 	#endregion
