@@ -29,9 +29,10 @@ namespace GpibBus
     }
 
     /// <summary>
-    /// Universal counter. "F0" is check mode, "F1".."F9" the function, R the gate and P the
-    /// difference mode, sent together as in "F2R5P0"; "G0" takes a reading, "G1" resets. A
-    /// reading is a 5-character head and the value, whose digits follow the gate time.
+    /// Universal counter. "F0" is check mode, which a device clear leaves, "F1".."F9" the
+    /// function, R the gate and P the difference mode, sent together as in "F2R5P0"; "G0" takes
+    /// a reading, "G1" resets. A reading is a 5-character head and the value, whose digits
+    /// follow the gate time.
     /// </summary>
     public class SC7201 : Instrument
     {
@@ -60,8 +61,8 @@ namespace GpibBus
             Match m = Regex.Match(unit, @"^F(\d)(?:R([03567]))?(?:P([01]))?$", RegexOptions.IgnoreCase);
             if (!m.Success) return false;
             int f = m.Groups[1].Value[0] - '0';
-            check = f == 0;
-            if (!check) Function(f);
+            if (f == 0) check = true;
+            else Function(f);
             if (m.Groups[2].Success) gate = m.Groups[2].Value[0] - '0';
             bool p1 = m.Groups[3].Value == "1";
             if (p1 && !diff) reference = Measure();
@@ -90,7 +91,7 @@ namespace GpibBus
         /// <summary>Input A is about 1.2345 MHz, input B half of it.</summary>
         double Measure()
         {
-            double a = Around(InputA, 0.5);
+            double a = Around(InputA, 40.0);
             if (check) return 10000000.0;
             switch (function)
             {
