@@ -381,7 +381,7 @@ Friend Class Form1
 			Exit Sub
 		End If
 
-		If RxBuf <> "0" Then
+		If RxBuf = "0" Then
 			MsgBox("SELF TEST結果 = 【 正常 】です。")
 		Else
 			MsgBox("SELF TEST結果 = 【 異常 】です。", MsgBoxStyle.Critical)
