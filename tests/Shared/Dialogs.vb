@@ -3,7 +3,8 @@ Imports System.Windows.Forms
 
 ''' <summary>
 ''' Answers the modal windows that a click opens, as a person at the screen would: each message box
-''' takes the next DialogResult queued, each file dialog the next file name (or DialogResult.Cancel).
+''' takes the next DialogResult queued, each file dialog the next file name (or DialogResult.Cancel),
+''' and any other window the next Sub(dialog As Form), which works its controls.
 ''' What every message box said is kept in Shown. With nothing queued a message box gets OK and a
 ''' file dialog Cancel.
 ''' </summary>
@@ -12,6 +13,7 @@ Public NotInheritable Class Dialogs
 
     Public ReadOnly Shown As New List(Of String)
     ReadOnly answers As New Queue(Of Object)
+    Private pending As Boolean
     WithEvents Ticker As New Timer With {.Interval = 50, .Enabled = True}
 
     Public Sub New(ParamArray answers() As Object)
@@ -22,13 +24,23 @@ Public NotInheritable Class Dialogs
 
     Private Sub Ticker_Tick(sender As Object, e As EventArgs) Handles Ticker.Tick
         Dim open = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible).ToList()
-        If open.Count = 0 Then Return
+        If open.Count = 0 OrElse pending Then Return
         Dim dialog = open.Last()
         Dim answer As Object = If(answers.Count > 0, answers.Dequeue(), Nothing)
+        ' Answered from the message loop, not from this tick: an answer may open another modal
+        ' window, whose loop must see this timer tick again.
+        pending = True
+        dialog.BeginInvoke(New Action(Sub() Respond(dialog, answer)))
+    End Sub
+
+    Private Sub Respond(dialog As Form, answer As Object)
+        pending = False
         Dim text = dialog.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
         If text IsNot Nothing Then
             Shown.Add(CStr(text.GetValue(dialog)))
             dialog.DialogResult = If(answer Is Nothing, DialogResult.OK, CType(answer, DialogResult))
+        ElseIf TypeOf answer Is [Delegate] Then
+            CType(answer, [Delegate]).DynamicInvoke(dialog)
         ElseIf TypeOf answer Is String Then
             Dim all = Descendants(dialog).ToList()
             all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = CStr(answer)
