@@ -264,7 +264,7 @@ Partial Class CtrlForm
         Me.Label7.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Label7.Size = New System.Drawing.Size(65, 12)
         Me.Label7.TabIndex = 12
-        Me.Label7.Text = "正弦波周期"
+        Me.Label7.Text = "ｻﾝﾌﾟﾘﾝｸﾞ周期"
         '
         'Label6
         '
@@ -277,7 +277,7 @@ Partial Class CtrlForm
         Me.Label6.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Label6.Size = New System.Drawing.Size(76, 12)
         Me.Label6.TabIndex = 11
-        Me.Label6.Text = "ｻﾝﾌﾟﾘﾝｸﾞ周期"
+        Me.Label6.Text = "正弦波周期"
         '
         'Label5
         '

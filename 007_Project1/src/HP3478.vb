@@ -108,8 +108,8 @@ Friend Class HP3478
 
         ' The event code and its status are packed together in lParam, and only the event code
         ' drives the branches below.
-        nEvent = CInt(CShort(eventArgs.lParam And &HFFFF0000) / &H10000)
-        nStatus = CShort(eventArgs.lParam Or &HFFFF0000) - &HFFFF0000
+        nEvent = CInt((eventArgs.lParam And &HFFFF0000) / &H10000)
+        nStatus = (eventArgs.lParam Or &HFFFF0000) - &HFFFF0000
         Select Case nEvent
             
                 Case 0  '無応答

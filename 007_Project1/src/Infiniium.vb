@@ -216,7 +216,7 @@ Friend Class Infiniium
             Exit Function
         End If
 
-        ErrorCode = U2GPIBAX.gptfrend()
+        U2GPIBAX.gptfrend()
 
         If U2GPIBAX.gpcount() <> DataNum Then
 
