@@ -72,3 +72,17 @@ Public NotInheritable Class Dialogs
         Ticker.Dispose()
     End Sub
 End Class
+
+Public Module Pixels
+    ''' <summary>How many pixels of a control, as it paints itself, have the color given.</summary>
+    Public Function Count(control As Control, color As Drawing.Color) As Integer
+        Using picture As New Drawing.Bitmap(control.Width, control.Height)
+            control.DrawToBitmap(picture, New Drawing.Rectangle(0, 0, control.Width, control.Height))
+            For x = 0 To picture.Width - 1
+                For y = 0 To picture.Height - 1
+                    If picture.GetPixel(x, y).ToArgb() = color.ToArgb() Then Count += 1
+                Next
+            Next
+        End Using
+    End Function
+End Module
