@@ -1860,7 +1860,7 @@ namespace MSDBGrid {
         }
         
         public void Dispose() {
-            this.Finalize();
+            this.GetType().GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
             // Suppressing finalization after the explicit Finalize call keeps the collector from
             // running that cleanup a second time.
             System.GC.SuppressFinalize(this);

@@ -232,7 +232,7 @@ namespace GpibBus
             if (!Regex.IsMatch(unit, @"^MEAS(ure)?\?\s*V,A,W$", RegexOptions.IgnoreCase))
                 return Setting(unit, "VOLTage:AUTO", "CURRent:AUTO", "RESPonse");
             double t = (DateTime.Now - start).TotalSeconds;
-            double volts = Around(1.0 + 0.05 * Math.Sin(t / 5.0), 0.002);
+            double volts = Around(0.6 + 0.05 * Math.Sin(t / 5.0), 0.002);
             double amps = Around(5e-4 + 3e-4 * Math.Sin(t / 3.0), 1e-6);
             Reply("V " + Field(volts) + ",A " + Field(amps) + ",W " + Field(volts * amps));
             return true;
