@@ -166,8 +166,6 @@ namespace GpibBus
         {
             srqTarget = mode == 1 ? target : null;
             srqContext = SynchronizationContext.Current;
-            Instrument requesting = devices.Values.FirstOrDefault(d => (d.StatusByte & 0x40) != 0);
-            if (requesting != null) RequestService(requesting);
         }
 
         /// <summary>Called by an instrument as it asserts SRQ.</summary>

@@ -43,7 +43,7 @@ namespace GpibBus
                 case "*TST?": Reply("0"); return true;
                 case "*STB?": Reply(StatusByte.ToString()); return true;
                 case "*CLS": StatusByte = 0; errors.Clear(); return true;
-                case "*RST": Settings.Clear(); Reset(); return true;
+                case "*RST": Settings.Clear(); return true;
                 case "*TRG": Trigger(); return true;
                 case "SYST:ERR?": Reply(errors.Count > 0 ? errors.Dequeue() : "+0,\"No error\""); return true;
             }
@@ -70,8 +70,6 @@ namespace GpibBus
 
         /// <summary>Device clear.</summary>
         public virtual void Clear() => output = null;
-
-        protected virtual void Reset() { }
 
         /// <summary>Group execute trigger.</summary>
         public virtual void Trigger() { }

@@ -19,7 +19,7 @@ namespace GpibBus
         public override void Trigger() => Reply(Around(1.0, 0.002).ToString("+0.00000E+0;-0.00000E+0", CultureInfo.InvariantCulture));
 
         /// <summary>A comma-separated list of codes such as F3 or PR1, each kept by its letters.</summary>
-        internal static bool Codes(string unit, Dictionary<string, string> settings)
+        static bool Codes(string unit, Dictionary<string, string> settings)
         {
             Match m = Regex.Match(unit, @"^(?:([A-Z]+)(\d+),?)+$", RegexOptions.IgnoreCase);
             for (int i = 0; m.Success && i < m.Groups[1].Captures.Count; i++)
