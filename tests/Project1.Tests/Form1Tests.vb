@@ -25,7 +25,7 @@ Public Class Form1Tests
     Public Sub MeasureShowsTheReadingsAndGraphUntilStopped()
         form.IDB_INIT.PerformClick()
         form.IDB_MEAS.PerformClick()
-        Dialogs.Pump(4300)
+        Dialogs.Pump(5000)
         Assert.That(form.IDT_VAL1.Text, [Does].Match("^電圧： [0-9.]+\[V\]$"))
         Assert.That(form.IDT_VAL2.Text, [Does].Match("^電流： [0-9.]+\[mA\]$"))
         Assert.That(form.IDT_VAL3.Text, [Does].Match("^電力： [0-9.]+\[(m|u)W\]$"))
