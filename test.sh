@@ -4,7 +4,6 @@ set -u
 cd "$(dirname "$0")"
 dotnet build GPIB.slnx -nologo -v q || exit 1
 packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
-export MONO_IOMAP=all
 xvfb-run -a mono "$packages/nunit.consolerunner/3.22.0/tools/nunit3-console.exe" --inprocess --noheader \
   tests/*/bin/Debug/*.Tests.dll 2>&1 | tee test.log
 rc=${PIPESTATUS[0]}
