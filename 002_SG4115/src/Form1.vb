@@ -117,8 +117,6 @@ Friend Class Form1
 			Com.Text = "gpwrt()ｴﾗｰ : " & CStr(rc)
 			Exit Sub
 		End If
-		' Len(RxBuf) is evaluated at each call, so only this read is sure to pass 256; the later
-		' reads pass the length of whatever RxBuf holds at that point.
 		rc = U2GPIBAX1.gpred(GpAdrsBuf, RxBuf, Len(RxBuf))
 		If rc <> 0 Then
 			Com.Text = "gpred()ｴﾗｰ : " & CStr(rc)
@@ -134,6 +132,7 @@ Friend Class Form1
 			Com.Text = "gpwrt()ｴﾗｰ : " & CStr(rc)
 			Exit Sub
 		End If
+		RxBuf = New String(Chr(0), 256)
 		rc = U2GPIBAX1.gpred(GpAdrsBuf, RxBuf, Len(RxBuf))
 		If rc <> 0 Then
 			Com.Text = "gpred()ｴﾗｰ : " & CStr(rc)
@@ -149,6 +148,7 @@ Friend Class Form1
 			Com.Text = "gpwrt()ｴﾗｰ : " & CStr(rc)
 			Exit Sub
 		End If
+		RxBuf = New String(Chr(0), 256)
 		rc = U2GPIBAX1.gpred(GpAdrsBuf, RxBuf, Len(RxBuf))
 		If rc <> 0 Then
 			Com.Text = "gpred()ｴﾗｰ : " & CStr(rc)
@@ -250,6 +250,7 @@ Friend Class Form1
 			Com.Text = "gpwrt()ｴﾗｰ : " & CStr(rc)
 			Exit Sub
 		End If
+		RxBuf = New String(Chr(0), 256)
 		rc = U2GPIBAX1.gpred(GpAdrsBuf, RxBuf, Len(RxBuf))
 		If rc <> 0 Then
 			Com.Text = "gpred()ｴﾗｰ : " & CStr(rc)
@@ -265,6 +266,7 @@ Friend Class Form1
 			Com.Text = "gpwrt()ｴﾗｰ : " & CStr(rc)
 			Exit Sub
 		End If
+		RxBuf = New String(Chr(0), 256)
 		rc = U2GPIBAX1.gpred(GpAdrsBuf, RxBuf, Len(RxBuf))
 		If rc <> 0 Then
 			Com.Text = "gpred()ｴﾗｰ : " & CStr(rc)

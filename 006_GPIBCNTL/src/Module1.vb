@@ -124,6 +124,7 @@ WinErrTrap:
 				' returns 0.
 				If (MsgBox("受信データを破棄してもよろしいですか？", MsgBoxStyle.YesNo, AppName) = MsgBoxResult.No) Then
 					' 破棄しない場合は再度保存
+					On Error GoTo -1
 					Continue Do
 				End If
 			End If

@@ -161,9 +161,9 @@ Public Class GPIBCNTLTests
     Public Sub ReceiveBinaryCancelAsksWhetherToDiscard()
         Init("1")
         Send("*IDN?")
-        Using dialogs As New Dialogs(DialogResult.Cancel, DialogResult.No, file)
+        Using dialogs As New Dialogs(DialogResult.Cancel, DialogResult.No, DialogResult.Cancel, DialogResult.No, file)
             form.IDB_RXBIN.PerformClick()
-            Assert.That(dialogs.Shown, [Is].EqualTo({"受信データを破棄してもよろしいですか？"}))
+            Assert.That(dialogs.Shown, [Is].EqualTo({"受信データを破棄してもよろしいですか？", "受信データを破棄してもよろしいですか？"}))
         End Using
         Assert.That(IO.File.ReadAllText(file), [Is].EqualTo("SIMULATED,R6552,0,1.0"))
     End Sub

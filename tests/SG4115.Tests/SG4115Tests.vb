@@ -55,7 +55,7 @@ Public Class SG4115Tests
         form.CH1INFREQ.Text = "2500"
         form.CH1INVOLT.Text = "1.5"
         form.CH1ON.PerformClick()
-        Assert.That({form.CH1WAVEMONITOR.Text, form.CH1VOLTMONITOR.Text, form.CH1FREQMONITOR.Text}, [Is].EqualTo({"SQU", "1.5", "250"}))
+        Assert.That({form.CH1WAVEMONITOR.Text, form.CH1VOLTMONITOR.Text, form.CH1FREQMONITOR.Text}, [Is].EqualTo({"SQU", "1.5", "2500"}))
         Assert.That(Ask(":OUT1:FREQ?") & " " & Ask(":OUT1:OUTP?"), [Is].EqualTo("2500 ON"))
         Assert.That(form.CH1OFF.Enabled And Not form.CH1ON.Enabled, [Is].True)
     End Sub
@@ -74,7 +74,7 @@ Public Class SG4115Tests
     Public Sub Ch2OnAndOffWorkOnTheSecondOutput()
         form.GpibClear.PerformClick()
         form.CH2ON.PerformClick()
-        Assert.That({form.CH2WAVEMONITOR.Text, form.CH2VOLTMONITOR.Text, form.CH2FREQMONITOR.Text}, [Is].EqualTo({"TRI", "5", "5"}))
+        Assert.That({form.CH2WAVEMONITOR.Text, form.CH2VOLTMONITOR.Text, form.CH2FREQMONITOR.Text}, [Is].EqualTo({"TRI", "5", "500"}))
         Assert.That(Ask(":OUT2:FREQ?") & " " & Ask(":OUT2:OUTP?"), [Is].EqualTo("500 ON"))
         form.CH2OFF.PerformClick()
         Assert.That(Ask(":OUT2:OUTP?"), [Is].EqualTo("OFF"))
