@@ -93,12 +93,12 @@ Friend Class Form1
 		SetFreq = Val(CH1INFREQ.Text)
 		TxBuf = TxBuf & ";FREQ "
 		' With SIN, 1000 Hz and 3 V this builds ":OUT1:FUNC SIN;FREQ 1000;OFFS:STAT OFF;AMPL
-		' 3;OUTP ON". The Double is turned into text with the current culture's number format.
-		TxBuf = TxBuf & SetFreq
+		' 3;OUTP ON". Str writes the Double with a period as the decimal mark in every culture.
+		TxBuf = TxBuf & Trim(Str(SetFreq))
 
 		SetVolt = Val(CH1INVOLT.Text)
 		TxBuf = TxBuf & ";OFFS:STAT OFF;AMPL "
-		TxBuf = TxBuf & SetVolt
+		TxBuf = TxBuf & Trim(Str(SetVolt))
 		' OUTP ON goes last in the single write, so the output is switched on only after waveform,
 		' frequency and amplitude are set.
 		TxBuf = TxBuf & ";OUTP ON"
@@ -214,11 +214,11 @@ Friend Class Form1
 
 		SetFreq = Val(CH2INFREQ.Text)
 		TxBuf = TxBuf & ";FREQ "
-		TxBuf = TxBuf & SetFreq
+		TxBuf = TxBuf & Trim(Str(SetFreq))
 
 		SetVolt = Val(CH2INVOLT.Text)
 		TxBuf = TxBuf & ";OFFS:STAT OFF;AMPL "
-		TxBuf = TxBuf & SetVolt
+		TxBuf = TxBuf & Trim(Str(SetVolt))
 		TxBuf = TxBuf & ";OUTP ON"
 
 		'アドレス指定命令　データ送信

@@ -72,7 +72,7 @@ namespace MSDBGrid
 		void KeyPress(ref short KeyAscii);
 		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(16)]
 		void Change();
-		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(42)]
+		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(17)]
 		void UnboundGetRelativeBookmark([In, MarshalAs(UnmanagedType.Struct)] ref object StartLocation, [In] int OffSet, [In, MarshalAs(UnmanagedType.Struct)] ref object NewLocation, [In] ref int ApproximatePosition);
 		[DispId(18), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
 		void UnboundReadData([MarshalAs(UnmanagedType.Interface)] RowBuffer RowBuf, [In, MarshalAs(UnmanagedType.Struct)] ref object StartLocation, [In] bool ReadPriorRows);

@@ -196,8 +196,13 @@ Friend Class Form1
         Dim binbuf() As Byte       '  Define C-char type for binrary file
         IDT_STATUS.Text = "受信中・・・"
         System.Windows.Forms.Application.DoEvents()
-        ' IDE_BINBUF must hold a positive whole number. With the default "4096", binbuf gets
+        ' IDE_BINBUF must hold a positive number. With the default "4096", binbuf gets
         ' indices 0 to 4095 and binbuf(0) is passed as the start of that space.
+        If Not IsNumeric(IDE_BINBUF.Text) OrElse Val(IDE_BINBUF.Text) < 1 Then
+            IDT_STATUS.Text = ""
+            MsgBox("バッファサイズには1以上の数を入力してください。", MsgBoxStyle.OkOnly, "GPIBコントロール")
+            Exit Sub
+        End If
         numbytes = CInt(IDE_BINBUF.Text)
         ReDim binbuf(numbytes - 1)
 
@@ -321,6 +326,11 @@ Friend Class Form1
         IDT_STATUS.Text = ""
         System.Windows.Forms.Application.DoEvents()
         ' set data length
+        If Not IsNumeric(IDE_BINBUF.Text) OrElse Val(IDE_BINBUF.Text) < 1 Then
+            IDT_STATUS.Text = ""
+            MsgBox("バッファサイズには1以上の数を入力してください。", MsgBoxStyle.OkOnly, "GPIBコントロール")
+            Exit Sub
+        End If
         length = CInt(IDE_BINBUF.Text)
         ReDim binbuf(length - 1)
 

@@ -67,6 +67,10 @@ Friend Class Form2
 		Call gp_tmout(10)
 		Call gp_delm("t", 0)
 		Call gp_delm("l", 10)
+		' The settings that the window shows go back to the start values as well.
+		g_tmout = 10
+		g_eoi = &H800S
+		g_delm = &HAS
 		Me.Close()
 	End Sub
 	
@@ -76,7 +80,11 @@ Friend Class Form2
 	
 	Private Sub IDB_SETTING_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles IDB_SETTING.Click
 		' Val reads only the leading number, so empty or non-numeric text gives a timeout of 0; a
-		' value beyond the Short range raises an overflow.
+		' value beyond the Short range is refused and the window stays open.
+		If Val(IDE_TMOUT.Text) > Short.MaxValue Or Val(IDE_TMOUT.Text) < Short.MinValue Then
+			MsgBox("タイムアウト値が範囲外です。", MsgBoxStyle.OkOnly, AppName)
+			Exit Sub
+		End If
 		g_tmout = CShort(Val(IDE_TMOUT.Text))
 		Call gp_tmout(g_tmout)
 		If (IDC_EOI.CheckState = System.Windows.Forms.CheckState.Checked) Then

@@ -504,6 +504,8 @@ SetProgToYG7651Error:
         Exit Function
 
 ErrExit:
+        ' Stops the timer first, so no tick runs again while the message is up.
+        RecvTimer.Enabled = False
         Status = MsgBox(Msg, MsgBoxStyle.Critical, "ﾌﾟﾛｸﾞﾗﾑ実行")
         GetDataFromYG7651 = -1
 
@@ -535,5 +537,6 @@ ErrExit:
             points(1).y = GraphRect1.Height / 2 - Databuf(Nn + 1) / 20 * GraphRect1.Height
             g.DrawLine(pen, points(0).x, points(0).y, points(1).x, points(1).y)
         Next
+        pen.Dispose()
     End Sub
 End Class

@@ -387,6 +387,8 @@ Friend Class Form1
                 IDT_XMIN.Text = Str(((g_getcount \ 4) - 1) * 2 - 120) & " 秒"
             End If
 		End If
+		RedPen.Dispose()
+		BluePen.Dispose()
 		
 		DrawGraph = 0
 		
@@ -515,6 +517,9 @@ Friend Class Form1
         Next i
 
         DrawGraph(myGraphics)
+        semitransBrush.Dispose()
+        gridPen.Dispose()
+        framePen.Dispose()
     End Sub
 
     ''' <summary>

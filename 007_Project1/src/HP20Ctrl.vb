@@ -64,6 +64,7 @@ Friend Class HP20Ctrl
 	Private Sub ComdInit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ComdInit.Click
 		'-- USB-GPIBの初期化　→　発振器をﾘﾓｰﾄ制御するとき必須 ----------
 		Dim Status As Short
+		ComdOutStart.Enabled = False
 
 		'--- 発振器パラメータのコントローラ変数への読み込み＆正当性チェック処理 --
 		Status = GetCtrlParam

@@ -241,10 +241,10 @@ Friend Class Infiniium
         'Infiniium計測データを電圧値に変換する
         '------------------------------------------------
         For idx = 0 To DataNum - 1 Step 2
-            ' Each point is two bytes, low byte first, because BYTeorder LSBFirst was sent before
-            ' the capture. Bytes 0x10, 0x02 give 528; with yRef 0, yInc 0.001 and yOrg 0.5 that is
-            ' (528 - 0) * 0.001 + 0.5 = 1.028 V.
-            wordVolts(wLsdidx) = ((CDbl(wordData(idx + 1) * 256 + wordData(idx)) - yRef) * yInc) + yOrg
+            ' Each point is a signed word of two bytes, low byte first, because BYTeorder LSBFirst
+            ' was sent before the capture. Bytes 0x10, 0x02 give 528 and 0xF0, 0xFF give -16; with
+            ' yRef 0, yInc 0.001 and yOrg 0.5, 528 is (528 - 0) * 0.001 + 0.5 = 1.028 V.
+            wordVolts(wLsdidx) = ((CDbl(BitConverter.ToInt16(New Byte() {wordData(idx), wordData(idx + 1)}, 0)) - yRef) * yInc) + yOrg
             wLsdidx = wLsdidx + 1
         Next
     End Sub
@@ -387,13 +387,13 @@ Friend Class Infiniium
         CommonDialog1Save.InitialDirectory = My.Application.Info.DirectoryPath
         CommonDialog1Save.OverwritePrompt = True
 
-        If CommonDialog1Save.ShowDialog = Windows.Forms.DialogResult.Cancel Then
-            On Error GoTo OverWriteResponse
-        End If
-
         CommonDialog1Save.Filter = "csv files(*.csv)|*.csv|All files (*.*)|*.*"
 
-        CommonDialog1Save.ShowDialog()
+        If CommonDialog1Save.ShowDialog = Windows.Forms.DialogResult.Cancel Then
+            Exit Sub
+        End If
+        On Error GoTo OverWriteResponse
+
         SaveFileName = CommonDialog1Save.FileName
         '-------------------------------------------------
 
@@ -416,8 +416,11 @@ Friend Class Infiniium
 
         'ファイルクローズ
         FileClose(1)
+        Exit Sub
 
 OverWriteResponse:
+        FileClose(1)
+        MsgBox("ファイル保存エラー [" & Err.Description & "]", MsgBoxStyle.Critical, "Infiniium")
     End Sub
 
     Private Sub IDCANCEL_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles IDCANCEL.Click

@@ -340,8 +340,8 @@ Friend Class SC7201
 
             If Status <> 0 Then
                 Msg = "u2gpibax.gpwrt()ｴﾗｰ :" & Status
-                MsgBox(Msg, MsgBoxStyle.Critical, "GPIB")
                 SC7201Timer.Enabled = False
+                MsgBox(Msg, MsgBoxStyle.Critical, "GPIB")
                 Return
             End If
 
@@ -352,8 +352,8 @@ Friend Class SC7201
 
             If Status <> 0 Then
                 Msg = "u2gpibax.gpred()ｴﾗｰ :" & Status
-                MsgBox(Msg, MsgBoxStyle.Critical, "GPIB")
                 SC7201Timer.Enabled = False
+                MsgBox(Msg, MsgBoxStyle.Critical, "GPIB")
                 Return
 
             End If

@@ -258,13 +258,13 @@ namespace GpibBus
 
     /// <summary>
     /// Oscilloscope: DIGitize captures channel 1, a 1 kHz sine of 0.8 V over 2 ms, as 1000 words.
-    /// WAVeform:DATA? gives them as the block "#8" + eight digits + two bytes a point, low byte
-    /// first; volts = (word - YREFerence) * YINCrement + YORigin.
+    /// WAVeform:DATA? gives them as the block "#8" + eight digits + a signed 16-bit word a point,
+    /// low byte first; volts = (word - YREFerence) * YINCrement + YORigin.
     /// </summary>
     public class Infiniium : Instrument
     {
         const int Points = 1000;
-        const double YIncrement = 1e-4, YOrigin = -1.6384, YReference = 0;
+        const double YIncrement = 1e-4, YOrigin = 0, YReference = 0;
         int[] words = Digitize();
 
         protected override string Identity => "SIMULATED,INFINIIUM,0,1.0";
@@ -279,7 +279,7 @@ namespace GpibBus
                 case "WAVEFORM:YREFERENCE?": Reply(YReference.ToString("R", CultureInfo.InvariantCulture)); return true;
                 case "WAVEFORM:DATA?":
                     var block = new StringBuilder("#8" + (2 * Points).ToString("D8"));
-                    foreach (int word in words) block.Append((char)(word & 0xFF)).Append((char)(word >> 8));
+                    foreach (int word in words) block.Append((char)(word & 0xFF)).Append((char)((word >> 8) & 0xFF));
                     Reply(block.ToString());
                     return true;
             }

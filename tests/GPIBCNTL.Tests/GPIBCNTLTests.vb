@@ -82,13 +82,43 @@ Public Class GPIBCNTLTests
     End Sub
 
     <Test>
-    Public Sub SettingsDefaultRestoresTenSecondsAndLf()
+    Public Sub SettingsRefuseATimeoutBeyondTheShortRange()
+        Init("3")
+        Dim stillOpen = False
+        Using dialogs As New Dialogs(
+                Sub(settings As Form)
+                    Dim dialog = CType(settings, Global.GPIBCNTL.Form2)
+                    dialog.IDE_TMOUT.Text = "40000"
+                    dialog.IDB_SETTING.PerformClick()
+                    stillOpen = dialog.Visible
+                    dialog.IDB_NOSETTING.PerformClick()
+                End Sub)
+            form.IDB_PARAM.PerformClick()
+            Assert.That(dialogs.Shown, [Is].EqualTo({"タイムアウト値が範囲外です。"}))
+        End Using
+        Assert.That(stillOpen, [Is].True)
+        Assert.That(GpibBus.Bus.TimeoutSeconds, [Is].Not.EqualTo(40000))
+    End Sub
+
+    <Test>
+    Public Sub SettingsDefaultRestoresTenSecondsAndLfAndShowsThemAgain()
         Init("3")
         GpibBus.GpDll.gp_tmout(3)
-        Using dialogs As New Dialogs(Sub(settings As Form) CType(settings, Global.GPIBCNTL.Form2).IDB_DEFAULT.PerformClick())
+        Global.GPIBCNTL.Module1.g_tmout = 3
+        Global.GPIBCNTL.Module1.g_delm = 13
+        Dim shown = ""
+        Using dialogs As New Dialogs(
+                Sub(settings As Form) CType(settings, Global.GPIBCNTL.Form2).IDB_DEFAULT.PerformClick(),
+                Sub(settings As Form)
+                    Dim dialog = CType(settings, Global.GPIBCNTL.Form2)
+                    shown = dialog.IDE_TMOUT.Text & dialog.IDC_EOI.Checked & dialog.IDC_RADIO3.Checked
+                    dialog.IDB_NOSETTING.PerformClick()
+                End Sub)
+            form.IDB_PARAM.PerformClick()
+            Assert.That({GpibBus.Bus.TimeoutSeconds, GpibBus.Bus.Delimiter}, [Is].EqualTo({10, 10}))
             form.IDB_PARAM.PerformClick()
         End Using
-        Assert.That({GpibBus.Bus.TimeoutSeconds, GpibBus.Bus.Delimiter}, [Is].EqualTo({10, 10}))
+        Assert.That(shown, [Is].EqualTo(" 10TrueTrue"))
     End Sub
 
     <Test>
@@ -148,13 +178,26 @@ Public Class GPIBCNTLTests
 
     <Test>
     Public Sub ReceiveBinarySavesTheReplyToTheFileChosen()
+        IO.File.WriteAllText(file, New String("x"c, 100))
         Init("1")
         Send("*IDN?")
-        Using dialogs As New Dialogs(file)
+        Using dialogs As New Dialogs(file, DialogResult.Yes)
             form.IDB_RXBIN.PerformClick()
         End Using
         Assert.That(IO.File.ReadAllText(file), [Is].EqualTo("SIMULATED,R6552,0,1.0"))
         Assert.That(form.IDT_RXBINCNT.Text, [Is].EqualTo(" 21"))
+    End Sub
+
+    <Test>
+    Public Sub BinaryTransfersRefuseABufferSizeBelowOne()
+        Init("1")
+        Using boxes As New Dialogs()
+            form.IDE_BINBUF.Text = "0"
+            form.IDB_RXBIN.PerformClick()
+            form.IDE_BINBUF.Text = ""
+            form.IDB_TXBIN.PerformClick()
+            Assert.That(boxes.Shown, [Is].EqualTo({"バッファサイズには1以上の数を入力してください。", "バッファサイズには1以上の数を入力してください。"}))
+        End Using
     End Sub
 
     <Test>

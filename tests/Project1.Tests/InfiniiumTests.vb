@@ -54,7 +54,7 @@ Public Class InfiniiumTests
     Public Sub SaveWritesARowOfVoltsForEachPoint()
         Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".csv")
         Measure()
-        Using dialogs As New Dialogs(file, file)
+        Using dialogs As New Dialogs(file)
             form.IDB_SAVE.PerformClick()
         End Using
         Dim rows = IO.File.ReadAllLines(file)
@@ -62,6 +62,23 @@ Public Class InfiniiumTests
         Assert.That(rows.Length, [Is].EqualTo(1001))
         Assert.That(rows(0), [Is].EqualTo("データ No,電圧[V]"))
         Assert.That(rows(500), [Is].EqualTo("499," & Format(Project1.Module1.wordVolts(499), "##0.00")))
+    End Sub
+
+    <Test>
+    Public Sub SaveWritesNothingOnCancelAndReportsAFileItCannotOpen()
+        Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".csv")
+        Dim written = {Path.Combine(CurDir(), "sample.csv"), Path.Combine(Project1.My.Application.Info.DirectoryPath, "sample.csv")}
+        Array.ForEach(written, AddressOf IO.File.Delete)
+        Measure()
+        Using dialogs As New Dialogs(DialogResult.Cancel)
+            form.IDB_SAVE.PerformClick()
+        End Using
+        Assert.That(written.Any(AddressOf IO.File.Exists), [Is].False)
+        Using lock As New FileStream(file, FileMode.Create, FileAccess.ReadWrite, FileShare.None), dialogs As New Dialogs(file, DialogResult.Yes)
+            form.IDB_SAVE.PerformClick()
+            Assert.That(dialogs.Shown.Last(), Does.StartWith("ファイル保存エラー ["))
+        End Using
+        IO.File.Delete(file)
     End Sub
 
     <Test>
