@@ -31,9 +31,14 @@ Public Class HP3478Tests
         Assert.That(form.SBYTE_Renamed.Text, [Is].EqualTo("41"))
         Dim first = form.READVAL.Text
         Assert.That(Val(first), [Is].EqualTo(1.0).Within(0.01))
-        form.OK.PerformClick()
-        Dialogs.Pump(200)
-        Assert.That(form.READVAL.Text, [Is].Not.EqualTo(first))
+        ' Two noisy readings can match by chance, so three more are taken.
+        Dim readings As New HashSet(Of String) From {first}
+        For i = 1 To 3
+            form.OK.PerformClick()
+            Dialogs.Pump(200)
+            readings.Add(form.READVAL.Text)
+        Next
+        Assert.That(readings.Count, [Is].GreaterThan(1))
     End Sub
 
     <Test>

@@ -37,9 +37,14 @@ Public Class R6552Tests
         form.INIT.PerformClick()
         form.OK.PerformClick()
         Dim first = form.Counter.Text
-        form.OK.PerformClick()
         Assert.That(Val(first), [Is].EqualTo(1.0).Within(0.01))
-        Assert.That(form.Counter.Text, [Is].Not.EqualTo(first))
+        ' Two noisy readings can match by chance, so three more are taken.
+        Dim readings As New HashSet(Of String) From {first}
+        For i = 1 To 3
+            form.OK.PerformClick()
+            readings.Add(form.Counter.Text)
+        Next
+        Assert.That(readings.Count, [Is].GreaterThan(1))
     End Sub
 
     <Test>
