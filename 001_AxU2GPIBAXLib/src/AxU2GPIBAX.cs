@@ -71,11 +71,10 @@ namespace AxU2GPIBAXLib {
         /// alone. The methods are virtual so a derived class can intercept any single call.
         /// </summary>
         public virtual int U2Gptfrins(int hUnit, int bufLen, ref short buf) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gptfrins", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gptfrins(hUnit, bufLen, ref buf);
-            return result;
+            return this.ocx.U2Gptfrins(hUnit, bufLen, ref buf);
         }
 
         /// <summary>
@@ -83,33 +82,31 @@ namespace AxU2GPIBAXLib {
         /// converted value is written into data.
         /// </summary>
         public virtual void gpstrtoflt(ref short bPoint, ref float data) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpstrtoflt", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
             this.ocx.gpstrtoflt(ref bPoint, ref data);
         }
 
         public virtual void gpstrtodbl(ref short bPoint, ref double data) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpstrtodbl", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
             this.ocx.gpstrtodbl(ref bPoint, ref data);
         }
 
         public virtual int gptfrout(string adrs, int bufLen, ref short buf) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gptfrout", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gptfrout(adrs, bufLen, ref buf);
-            return result;
+            return this.ocx.gptfrout(adrs, bufLen, ref buf);
         }
 
         public virtual int U2Gptfrout(int hUnit, string adrs, int bufLen, ref short buf) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gptfrout", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gptfrout(hUnit, adrs, bufLen, ref buf);
-            return result;
+            return this.ocx.U2Gptfrout(hUnit, adrs, bufLen, ref buf);
         }
 
         /// <summary>
@@ -118,11 +115,10 @@ namespace AxU2GPIBAXLib {
         /// already be a type the control accepts.
         /// </summary>
         public virtual int gptfroutdotNET(string adrs, int bufLen, ref object buf) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gptfroutdotNET", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gptfroutdotNET(adrs, bufLen, ref buf);
-            return result;
+            return this.ocx.gptfroutdotNET(adrs, bufLen, ref buf);
         }
 
         /// <summary>
@@ -130,19 +126,17 @@ namespace AxU2GPIBAXLib {
         /// it. bufLen is forwarded as given and is not compared with what comes back.
         /// </summary>
         public virtual int gptfrindotNET(string adrs, int bufLen, out object buf) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gptfrindotNET", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gptfrindotNET(adrs, bufLen, out buf);
-            return result;
+            return this.ocx.gptfrindotNET(adrs, bufLen, out buf);
         }
 
         public virtual int gptfrinsdotNET(int bufLen, out object buf) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gptfrinsdotNET", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gptfrinsdotNET(bufLen, out buf);
-            return result;
+            return this.ocx.gptfrinsdotNET(bufLen, out buf);
         }
 
         /// <summary>
@@ -150,19 +144,17 @@ namespace AxU2GPIBAXLib {
         /// that the caller must cast.
         /// </summary>
         public virtual int gprdsdotNET(string adrs, out object status_byte) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gprdsdotNET", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gprdsdotNET(adrs, out status_byte);
-            return result;
+            return this.ocx.gprdsdotNET(adrs, out status_byte);
         }
 
         public virtual int gprds1dotNET(string adrs, out object status_byte) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gprds1dotNET", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gprds1dotNET(adrs, out status_byte);
-            return result;
+            return this.ocx.gprds1dotNET(adrs, out status_byte);
         }
 
         /// <summary>
@@ -170,65 +162,59 @@ namespace AxU2GPIBAXLib {
         /// second.
         /// </summary>
         public virtual int U2GpEnumUnitdotNET(out object pUnitId, short maxUnit) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2GpEnumUnitdotNET", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2GpEnumUnitdotNET(out pUnitId, maxUnit);
-            return result;
+            return this.ocx.U2GpEnumUnitdotNET(out pUnitId, maxUnit);
         }
 
         public virtual int U2GptfroutdotNET(int hUnit, string adrs, int bufLen, ref object buf) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2GptfroutdotNET", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2GptfroutdotNET(hUnit, adrs, bufLen, ref buf);
-            return result;
+            return this.ocx.U2GptfroutdotNET(hUnit, adrs, bufLen, ref buf);
         }
 
         public virtual int U2GptfrindotNET(int hUnit, string adrs, int bufLen, out object buf) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2GptfrindotNET", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2GptfrindotNET(hUnit, adrs, bufLen, out buf);
-            return result;
+            return this.ocx.U2GptfrindotNET(hUnit, adrs, bufLen, out buf);
         }
 
         public virtual int U2GptfrinsdotNET(int hUnit, int bufLen, out object buf) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2GptfrinsdotNET", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2GptfrinsdotNET(hUnit, bufLen, out buf);
-            return result;
+            return this.ocx.U2GptfrinsdotNET(hUnit, bufLen, out buf);
         }
 
         public virtual int U2GprdsdotNET(int hUnit, string adrs, out object status_byte) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2GprdsdotNET", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2GprdsdotNET(hUnit, adrs, out status_byte);
-            return result;
+            return this.ocx.U2GprdsdotNET(hUnit, adrs, out status_byte);
         }
 
         public virtual int U2Gprds1dotNET(int hUnit, string adrs, out object status_byte) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gprds1dotNET", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gprds1dotNET(hUnit, adrs, out status_byte);
-            return result;
+            return this.ocx.U2Gprds1dotNET(hUnit, adrs, out status_byte);
         }
 
         /// <summary>
         /// Same as gpstrtoflt, with bPoint passed as an object by reference instead of a short.
         /// </summary>
         public virtual void gpstrtofltdotNET(ref object bPoint, ref float data) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpstrtofltdotNET", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
             this.ocx.gpstrtofltdotNET(ref bPoint, ref data);
         }
 
         public virtual void gpstrtodbldotNET(ref object bPoint, ref double data) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpstrtodbldotNET", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
             this.ocx.gpstrtodbldotNET(ref bPoint, ref data);
@@ -238,67 +224,59 @@ namespace AxU2GPIBAXLib {
         /// Takes no arguments and forwards the control's int result unchanged.
         /// </summary>
         public virtual int gpsrqCheck() {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpsrqCheck", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpsrqCheck();
-            return result;
+            return this.ocx.gpsrqCheck();
         }
 
         public virtual int U2GpsrqCheck(int hUnit) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2GpsrqCheck", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2GpsrqCheck(hUnit);
-            return result;
+            return this.ocx.U2GpsrqCheck(hUnit);
         }
 
         public virtual int gpwrtd(string buf, int bufLen) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpwrtd", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpwrtd(buf, bufLen);
-            return result;
+            return this.ocx.gpwrtd(buf, bufLen);
         }
 
         public virtual int U2Gpwrtd(int hUnit, string buf, int bufLen) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gpwrtd", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gpwrtd(hUnit, buf, bufLen);
-            return result;
+            return this.ocx.U2Gpwrtd(hUnit, buf, bufLen);
         }
 
         public virtual int gptfroutd(int bufLen, ref short buf) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gptfroutd", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gptfroutd(bufLen, ref buf);
-            return result;
+            return this.ocx.gptfroutd(bufLen, ref buf);
         }
 
         public virtual int U2Gptfroutd(int hUnit, int bufLen, ref short buf) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gptfroutd", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gptfroutd(hUnit, bufLen, ref buf);
-            return result;
+            return this.ocx.U2Gptfroutd(hUnit, bufLen, ref buf);
         }
 
         public virtual int gptfroutddotNET(int bufLen, ref object buf) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gptfroutddotNET", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gptfroutddotNET(bufLen, ref buf);
-            return result;
+            return this.ocx.gptfroutddotNET(bufLen, ref buf);
         }
 
         public virtual int U2GptfroutddotNET(int hUnit, int bufLen, ref object buf) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2GptfroutddotNET", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2GptfroutddotNET(hUnit, bufLen, ref buf);
-            return result;
+            return this.ocx.U2GptfroutddotNET(hUnit, bufLen, ref buf);
         }
 
         /// <summary>
@@ -306,23 +284,21 @@ namespace AxU2GPIBAXLib {
         /// and is never compared with the string's length here.
         /// </summary>
         public virtual int gpfindlstn(ref string adrs, int adrsLen) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpfindlstn", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpfindlstn(ref adrs, adrsLen);
-            return result;
+            return this.ocx.gpfindlstn(ref adrs, adrsLen);
         }
 
         public virtual int U2Gpfindlstn(int hUnit, ref string adrs, int adrsLen) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gpfindlstn", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gpfindlstn(hUnit, ref adrs, adrsLen);
-            return result;
+            return this.ocx.U2Gpfindlstn(hUnit, ref adrs, adrsLen);
         }
 
         public virtual void AboutBox() {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AboutBox", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
             this.ocx.AboutBox();
@@ -333,7 +309,7 @@ namespace AxU2GPIBAXLib {
         /// explicit conversion such as ToInt32 before it can be passed.
         /// </summary>
         public virtual void GpPostMessage(int hWnd, int uMsg) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GpPostMessage", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
             this.ocx.GpPostMessage(hWnd, uMsg);
@@ -344,73 +320,65 @@ namespace AxU2GPIBAXLib {
         /// forwarded unchanged.
         /// </summary>
         public virtual short OutPort(short reg, short bOutVal) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("OutPort", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short result = this.ocx.OutPort(reg, bOutVal);
-            return result;
+            return this.ocx.OutPort(reg, bOutVal);
         }
 
         /// <summary>
         /// Returns the control's short value for reg as it is.
         /// </summary>
         public virtual short InPort(short reg) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("InPort", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short result = this.ocx.InPort(reg);
-            return result;
+            return this.ocx.InPort(reg);
         }
 
         /// <summary>
         /// All three values are forwarded as shorts with no range check in this class.
         /// </summary>
         public virtual int gpinit(short gpAdrs, short iOBase, short irqNo) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpinit", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpinit(gpAdrs, iOBase, irqNo);
-            return result;
+            return this.ocx.gpinit(gpAdrs, iOBase, irqNo);
         }
 
         public virtual int gpcli() {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpcli", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpcli();
-            return result;
+            return this.ocx.gpcli();
         }
 
         public virtual int gpren() {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpren", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpren();
-            return result;
+            return this.ocx.gpren();
         }
 
         public virtual int gpclr(string adrs) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpclr", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpclr(adrs);
-            return result;
+            return this.ocx.gpclr(adrs);
         }
 
         public virtual int gpmyadr() {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpmyadr", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpmyadr();
-            return result;
+            return this.ocx.gpmyadr();
         }
 
         public virtual int gpwrt(string adrs, string buf) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpwrt", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpwrt(adrs, buf);
-            return result;
+            return this.ocx.gpwrt(adrs, buf);
         }
 
         /// <summary>
@@ -418,104 +386,93 @@ namespace AxU2GPIBAXLib {
         /// as they are, with no unit conversion in this class.
         /// </summary>
         public virtual void gpwait(int waitSecTime) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpwait", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
             this.ocx.gpwait(waitSecTime);
         }
 
         public virtual int gptrg(string adrs) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gptrg", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gptrg(adrs);
-            return result;
+            return this.ocx.gptrg(adrs);
         }
 
         public virtual int gpwsrq(int waitTime) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpwsrq", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpwsrq(waitTime);
-            return result;
+            return this.ocx.gpwsrq(waitTime);
         }
 
         public virtual int gpwsrqb(int waitTime) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpwsrqb", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpwsrqb(waitTime);
-            return result;
+            return this.ocx.gpwsrqb(waitTime);
         }
 
         public virtual int gpredrst() {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpredrst", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpredrst();
-            return result;
+            return this.ocx.gpredrst();
         }
 
         /// <summary>
         /// hWnd is an int as in GpPostMessage; srqMode is forwarded unchanged.
         /// </summary>
         public virtual int gpsrq(int hWnd, int srqMode) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpsrq", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpsrq(hWnd, srqMode);
-            return result;
+            return this.ocx.gpsrq(hWnd, srqMode);
         }
 
         public virtual int gplcl(string adrs) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gplcl", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gplcl(adrs);
-            return result;
+            return this.ocx.gplcl(adrs);
         }
 
         public virtual int gpllo() {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpllo", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpllo();
-            return result;
+            return this.ocx.gpllo();
         }
 
         /// <summary>
         /// secTime is forwarded unchanged; this class keeps no copy of the timeout.
         /// </summary>
         public virtual int gptmout(int secTime) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gptmout", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gptmout(secTime);
-            return result;
+            return this.ocx.gptmout(secTime);
         }
 
         public virtual int gpdelay(int usecTime) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpdelay", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpdelay(usecTime);
-            return result;
+            return this.ocx.gpdelay(usecTime);
         }
 
         public virtual int gpsetdelay(int delayTime) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpsetdelay", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpsetdelay(delayTime);
-            return result;
+            return this.ocx.gpsetdelay(delayTime);
         }
 
         public virtual int gpcount() {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpcount", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpcount();
-            return result;
+            return this.ocx.gpcount();
         }
 
         /// <summary>
@@ -523,37 +480,34 @@ namespace AxU2GPIBAXLib {
         /// control.
         /// </summary>
         public virtual int gpdelm(string mode, int dlm) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpdelm", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpdelm(mode, dlm);
-            return result;
+            return this.ocx.gpdelm(mode, dlm);
         }
 
         public virtual int gptfrinit(string adrs) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gptfrinit", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gptfrinit(adrs);
-            return result;
+            return this.ocx.gptfrinit(adrs);
         }
 
         /// <summary>
         /// Returns nothing, so no status comes back from this call.
         /// </summary>
         public virtual void gptfrend() {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gptfrend", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
             this.ocx.gptfrend();
         }
 
         public virtual int gpwtb(string buf) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpwtb", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpwtb(buf);
-            return result;
+            return this.ocx.gpwtb(buf);
         }
 
         /// <summary>
@@ -562,18 +516,17 @@ namespace AxU2GPIBAXLib {
         /// argument at all.
         /// </summary>
         public virtual int U2GpOpenUnit(short unitId) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2GpOpenUnit", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2GpOpenUnit(unitId);
-            return result;
+            return this.ocx.U2GpOpenUnit(unitId);
         }
 
         /// <summary>
         /// Returns nothing, so there is no result code to check after closing.
         /// </summary>
         public virtual void U2GpCloseUnit(int hUnit) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2GpCloseUnit", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
             this.ocx.U2GpCloseUnit(hUnit);
@@ -584,189 +537,167 @@ namespace AxU2GPIBAXLib {
         /// against it.
         /// </summary>
         public virtual int U2GpEnumUnit(ref short pUnitId, short maxUnit) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2GpEnumUnit", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2GpEnumUnit(ref pUnitId, maxUnit);
-            return result;
+            return this.ocx.U2GpEnumUnit(ref pUnitId, maxUnit);
         }
 
         /// <summary>
         /// Per-unit form of OutPort, with hUnit added in front of the same arguments.
         /// </summary>
         public virtual short U2OutPort(int hUnit, short reg, short bOutVal) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2OutPort", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short result = this.ocx.U2OutPort(hUnit, reg, bOutVal);
-            return result;
+            return this.ocx.U2OutPort(hUnit, reg, bOutVal);
         }
 
         public virtual short U2InPort(int hUnit, short reg) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2InPort", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short result = this.ocx.U2InPort(hUnit, reg);
-            return result;
+            return this.ocx.U2InPort(hUnit, reg);
         }
 
         /// <summary>
         /// The per-unit form takes only hUnit and gpAdrs, with no port or interrupt arguments.
         /// </summary>
         public virtual int U2Gpinit(int hUnit, short gpAdrs) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gpinit", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gpinit(hUnit, gpAdrs);
-            return result;
+            return this.ocx.U2Gpinit(hUnit, gpAdrs);
         }
 
         public virtual int U2Gpcli(int hUnit) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gpcli", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gpcli(hUnit);
-            return result;
+            return this.ocx.U2Gpcli(hUnit);
         }
 
         public virtual int U2Gpren(int hUnit) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gpren", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gpren(hUnit);
-            return result;
+            return this.ocx.U2Gpren(hUnit);
         }
 
         public virtual int U2Gpclr(int hUnit, string adrs) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gpclr", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gpclr(hUnit, adrs);
-            return result;
+            return this.ocx.U2Gpclr(hUnit, adrs);
         }
 
         public virtual int U2Gpmyadr(int hUnit) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gpmyadr", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gpmyadr(hUnit);
-            return result;
+            return this.ocx.U2Gpmyadr(hUnit);
         }
 
         public virtual int U2Gpwrt(int hUnit, string adrs, string buf) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gpwrt", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gpwrt(hUnit, adrs, buf);
-            return result;
+            return this.ocx.U2Gpwrt(hUnit, adrs, buf);
         }
 
         public virtual int U2Gptrg(int hUnit, string adrs) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gptrg", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gptrg(hUnit, adrs);
-            return result;
+            return this.ocx.U2Gptrg(hUnit, adrs);
         }
 
         public virtual int U2Gpwsrq(int hUnit, int waitSecTime) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gpwsrq", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gpwsrq(hUnit, waitSecTime);
-            return result;
+            return this.ocx.U2Gpwsrq(hUnit, waitSecTime);
         }
 
         public virtual int U2Gpwsrqb(int hUnit, int waitSecTime) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gpwsrqb", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gpwsrqb(hUnit, waitSecTime);
-            return result;
+            return this.ocx.U2Gpwsrqb(hUnit, waitSecTime);
         }
 
         public virtual int U2Gpredrst(int hUnit) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gpredrst", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gpredrst(hUnit);
-            return result;
+            return this.ocx.U2Gpredrst(hUnit);
         }
 
         public virtual int U2Gpsrq(int hUnit, int hWnd, int srqMode) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gpsrq", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gpsrq(hUnit, hWnd, srqMode);
-            return result;
+            return this.ocx.U2Gpsrq(hUnit, hWnd, srqMode);
         }
 
         public virtual int U2Gplcl(int hUnit, string adrs) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gplcl", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gplcl(hUnit, adrs);
-            return result;
+            return this.ocx.U2Gplcl(hUnit, adrs);
         }
 
         public virtual int U2Gpllo(int hUnit) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gpllo", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gpllo(hUnit);
-            return result;
+            return this.ocx.U2Gpllo(hUnit);
         }
 
         public virtual int U2Gptmout(int hUnit, int secTime) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gptmout", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gptmout(hUnit, secTime);
-            return result;
+            return this.ocx.U2Gptmout(hUnit, secTime);
         }
 
         public virtual int U2Gpsetdelay(int hUnit, int delayTime) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gpsetdelay", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gpsetdelay(hUnit, delayTime);
-            return result;
+            return this.ocx.U2Gpsetdelay(hUnit, delayTime);
         }
 
         public virtual int U2Gpcount(int hUnit) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gpcount", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gpcount(hUnit);
-            return result;
+            return this.ocx.U2Gpcount(hUnit);
         }
 
         public virtual int U2Gpdelm(int hUnit, string mode, int dlm) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gpdelm", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gpdelm(hUnit, mode, dlm);
-            return result;
+            return this.ocx.U2Gpdelm(hUnit, mode, dlm);
         }
 
         public virtual int U2Gptfrinit(int hUnit, string adrs) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gptfrinit", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gptfrinit(hUnit, adrs);
-            return result;
+            return this.ocx.U2Gptfrinit(hUnit, adrs);
         }
 
         public virtual int U2Gpwtb(int hUnit, string buf) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gpwtb", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gpwtb(hUnit, buf);
-            return result;
+            return this.ocx.U2Gpwtb(hUnit, buf);
         }
 
         public virtual void U2Gptfrend(int hUnit) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gptfrend", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
             this.ocx.U2Gptfrend(hUnit);
@@ -777,46 +708,41 @@ namespace AxU2GPIBAXLib {
         /// assigned. bufLen is forwarded without any check against buf.
         /// </summary>
         public virtual int gpred(string adrs, ref string buf, int bufLen) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpred", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpred(adrs, ref buf, bufLen);
-            return result;
+            return this.ocx.gpred(adrs, ref buf, bufLen);
         }
 
         public virtual int gprds(string adrs, ref short status_byte) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gprds", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gprds(adrs, ref status_byte);
-            return result;
+            return this.ocx.gprds(adrs, ref status_byte);
         }
 
         public virtual int gprds1(string adrs, ref short status_byte) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gprds1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gprds1(adrs, ref status_byte);
-            return result;
+            return this.ocx.gprds1(adrs, ref status_byte);
         }
 
         /// <summary>
         /// Same by-reference rule for buf as gpred, with no address argument.
         /// </summary>
         public virtual int gpredd(ref string buf, int bufLen) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpredd", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpredd(ref buf, bufLen);
-            return result;
+            return this.ocx.gpredd(ref buf, bufLen);
         }
 
         public virtual int gpredah(string adrs, ref string buf, int bufLen) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gpredah", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gpredah(adrs, ref buf, bufLen);
-            return result;
+            return this.ocx.gpredah(adrs, ref buf, bufLen);
         }
 
         /// <summary>
@@ -825,67 +751,59 @@ namespace AxU2GPIBAXLib {
         /// same holds for every other method that takes ref short buf with a length.
         /// </summary>
         public virtual int gptfrin(string adrs, int bufLen, ref short buf) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gptfrin", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gptfrin(adrs, bufLen, ref buf);
-            return result;
+            return this.ocx.gptfrin(adrs, bufLen, ref buf);
         }
 
         public virtual int gptfrins(int bufLen, ref short buf) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("gptfrins", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.gptfrins(bufLen, ref buf);
-            return result;
+            return this.ocx.gptfrins(bufLen, ref buf);
         }
 
         public virtual int U2Gprds(int hUnit, string adrs, ref short status_byte) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gprds", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gprds(hUnit, adrs, ref status_byte);
-            return result;
+            return this.ocx.U2Gprds(hUnit, adrs, ref status_byte);
         }
 
         public virtual int U2Gprds1(int hUnit, string adrs, ref short status_byte) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gprds1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gprds1(hUnit, adrs, ref status_byte);
-            return result;
+            return this.ocx.U2Gprds1(hUnit, adrs, ref status_byte);
         }
 
         public virtual int U2Gpred(int hUnit, string adrs, ref string buf, int bufLen) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gpred", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gpred(hUnit, adrs, ref buf, bufLen);
-            return result;
+            return this.ocx.U2Gpred(hUnit, adrs, ref buf, bufLen);
         }
 
         public virtual int U2Gpredd(int hUnit, ref string buf, int bufLen) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gpredd", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gpredd(hUnit, ref buf, bufLen);
-            return result;
+            return this.ocx.U2Gpredd(hUnit, ref buf, bufLen);
         }
 
         public virtual int U2Gpredah(int hUnit, string adrs, ref string buf, int bufLen) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gpredah", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gpredah(hUnit, adrs, ref buf, bufLen);
-            return result;
+            return this.ocx.U2Gpredah(hUnit, adrs, ref buf, bufLen);
         }
 
         public virtual int U2Gptfrin(int hUnit, string adrs, int bufLen, ref short buf) {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("U2Gptfrin", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.U2Gptfrin(hUnit, adrs, bufLen, ref buf);
-            return result;
+            return this.ocx.U2Gptfrin(hUnit, adrs, bufLen, ref buf);
         }
 
         /// <summary>
@@ -896,7 +814,7 @@ namespace AxU2GPIBAXLib {
         /// seen at run time.
         /// </summary>
         protected override void CreateHandle() {
-            if ((this.ocx == null)) {
+            if (this.ocx == null) {
                 this.ocx = ((U2GPIBAXLib._DU2GPIBAX)(Microsoft.VisualBasic.Interaction.CreateObject("U2GPIBAX.U2GPIBAXCtrl.1", "")));
                 this.eventMulticaster = new AxU2GPIBAXEventMulticaster(this);
                 ((U2GPIBAXLib.U2GPIBAX)(this.ocx)).add_OnEventMsg(this.eventMulticaster.OnEventMsg);
@@ -962,7 +880,7 @@ namespace AxU2GPIBAXLib {
         /// types in this assembly can call it while users of the control cannot.
         /// </summary>
         internal void RaiseOnOnEventMsg(object sender, _DU2GPIBAXEvents_OnEventMsgEvent e) {
-            if ((this._DU2GPIBAXEvents_OnEventMsgEvent != null)) {
+            if (this._DU2GPIBAXEvents_OnEventMsgEvent != null) {
                 this._DU2GPIBAXEvents_OnEventMsgEvent(sender, e);
             }
         }

@@ -28,10 +28,9 @@ namespace AxU2GPIBAXLib
     
         public virtual void OnEventMsg (int wParam, int lParam)
         {
-            _DU2GPIBAXEvents_OnEventMsgEvent e = new _DU2GPIBAXEvents_OnEventMsgEvent(wParam, lParam);
             // Sender is the wrapper control, not this sink, so application handlers see the
             // control itself.
-            parent.RaiseOnOnEventMsg(parent,e);
+            parent.RaiseOnOnEventMsg(parent, new _DU2GPIBAXEvents_OnEventMsgEvent(wParam, lParam));
         }
     }
 
