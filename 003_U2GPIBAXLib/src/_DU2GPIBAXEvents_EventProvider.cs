@@ -37,7 +37,7 @@ namespace U2GPIBAXLib
             System.Runtime.InteropServices.ComTypes.IConnectionPoint pCP = null;
             Guid tmp = new Guid(new byte[] { 0xde, 0x0a, 0xff, 0xf2, 0xe5, 0x2e, 0x13, 0x4a, 0x8a, 0x48, 0xa4, 0xf3, 0x07, 0xcb, 0x9a, 0xae });
             m_ConnectionPointContainer.FindConnectionPoint(ref tmp, out pCP);
-            this.m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint) pCP;
+            this.m_ConnectionPoint = pCP;
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 
