@@ -31,30 +31,14 @@ namespace MSDBGrid {
         /// </summary>
         private void Init() {
             System.Runtime.InteropServices.ComTypes.IConnectionPoint pPoint = null;
-            // The byte table is the interface ID of the outgoing event interface requested from
-            // the container. It must match the interface the sink helper implements, or the lookup
+            // This is the interface ID of the outgoing event interface requested from the
+            // container. It must match the interface the sink helper implements, or the lookup
             // or the Advise calls fail.
-            System.Guid tmp = new System.Guid(new byte[] {
-                        5,
-                        140,
-                        2,
-                        0,
-                        0,
-                        0,
-                        0,
-                        0,
-                        192,
-                        0,
-                        0,
-                        0,
-                        0,
-                        0,
-                        0,
-                        70});
+            System.Guid eventsGuid = new System.Guid("00028C05-0000-0000-C000-000000000046");
             // A failing result surfaces here as an exception. Both fields then stay null, so the
             // next add retries the lookup from scratch.
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref tmp, out pPoint);
-            this.m_ConnectionPoint = ((System.Runtime.InteropServices.ComTypes.IConnectionPoint)(pPoint));
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out pPoint);
+            this.m_ConnectionPoint = pPoint;
             // The list is created only here, right after the connection point is set. Every later
             // add can therefore use both fields without a null check.
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
@@ -72,7 +56,7 @@ namespace MSDBGrid {
             try {
                 // Null here covers both the first subscription and a resubscription after the last
                 // handler was removed, which released the old connection point.
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -102,24 +86,23 @@ namespace MSDBGrid {
             try {
                 // A null list means nothing is subscribed and there is no connection point to
                 // unadvise.
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     // The count is read before the removal, so a value of 1 below means the list
                     // has just become empty.
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
                         // Only helpers created by add_Click have this field set. Equals compares
                         // target and method, so a separately created delegate for the same method
                         // and target still matches.
-                        if (((helper.m_ClickDelegate != null) 
-                                    && helper.m_ClickDelegate.Equals(handler))) {
+                        if (helper.m_ClickDelegate != null && helper.m_ClickDelegate.Equals(handler)) {
                             // The helper leaves the list before Unadvise runs. If Unadvise throws,
                             // the helper is already gone from the list.
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
                             // The count includes helpers for every event type. The connection
                             // point is released only when no handler of any kind remains.
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 // This drops the runtime wrapper's hold on the connection point.
                                 // The field must not be used afterwards, which is why it is nulled
                                 // next.
@@ -149,7 +132,7 @@ namespace MSDBGrid {
         public void add_DblClick(DBGridEvents_DblClickEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -171,15 +154,14 @@ namespace MSDBGrid {
         public void remove_DblClick(DBGridEvents_DblClickEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_DblClickDelegate != null) 
-                                    && helper.m_DblClickDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_DblClickDelegate != null && helper.m_DblClickDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -200,7 +182,7 @@ namespace MSDBGrid {
         public void add_AfterColUpdate(DBGridEvents_AfterColUpdateEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -222,15 +204,14 @@ namespace MSDBGrid {
         public void remove_AfterColUpdate(DBGridEvents_AfterColUpdateEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_AfterColUpdateDelegate != null) 
-                                    && helper.m_AfterColUpdateDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_AfterColUpdateDelegate != null && helper.m_AfterColUpdateDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -251,7 +232,7 @@ namespace MSDBGrid {
         public void add_AfterDelete(DBGridEvents_AfterDeleteEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -272,15 +253,14 @@ namespace MSDBGrid {
         public void remove_AfterDelete(DBGridEvents_AfterDeleteEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_AfterDeleteDelegate != null) 
-                                    && helper.m_AfterDeleteDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_AfterDeleteDelegate != null && helper.m_AfterDeleteDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -301,7 +281,7 @@ namespace MSDBGrid {
         public void add_AfterInsert(DBGridEvents_AfterInsertEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -322,15 +302,14 @@ namespace MSDBGrid {
         public void remove_AfterInsert(DBGridEvents_AfterInsertEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_AfterInsertDelegate != null) 
-                                    && helper.m_AfterInsertDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_AfterInsertDelegate != null && helper.m_AfterInsertDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -351,7 +330,7 @@ namespace MSDBGrid {
         public void add_AfterUpdate(DBGridEvents_AfterUpdateEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -372,15 +351,14 @@ namespace MSDBGrid {
         public void remove_AfterUpdate(DBGridEvents_AfterUpdateEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_AfterUpdateDelegate != null) 
-                                    && helper.m_AfterUpdateDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_AfterUpdateDelegate != null && helper.m_AfterUpdateDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -401,7 +379,7 @@ namespace MSDBGrid {
         public void add_BeforeColUpdate(DBGridEvents_BeforeColUpdateEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -422,15 +400,14 @@ namespace MSDBGrid {
         public void remove_BeforeColUpdate(DBGridEvents_BeforeColUpdateEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_BeforeColUpdateDelegate != null) 
-                                    && helper.m_BeforeColUpdateDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_BeforeColUpdateDelegate != null && helper.m_BeforeColUpdateDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -451,7 +428,7 @@ namespace MSDBGrid {
         public void add_BeforeDelete(DBGridEvents_BeforeDeleteEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -472,15 +449,14 @@ namespace MSDBGrid {
         public void remove_BeforeDelete(DBGridEvents_BeforeDeleteEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_BeforeDeleteDelegate != null) 
-                                    && helper.m_BeforeDeleteDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_BeforeDeleteDelegate != null && helper.m_BeforeDeleteDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -501,7 +477,7 @@ namespace MSDBGrid {
         public void add_BeforeInsert(DBGridEvents_BeforeInsertEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -522,15 +498,14 @@ namespace MSDBGrid {
         public void remove_BeforeInsert(DBGridEvents_BeforeInsertEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_BeforeInsertDelegate != null) 
-                                    && helper.m_BeforeInsertDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_BeforeInsertDelegate != null && helper.m_BeforeInsertDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -551,7 +526,7 @@ namespace MSDBGrid {
         public void add_BeforeUpdate(DBGridEvents_BeforeUpdateEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -572,15 +547,14 @@ namespace MSDBGrid {
         public void remove_BeforeUpdate(DBGridEvents_BeforeUpdateEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_BeforeUpdateDelegate != null) 
-                                    && helper.m_BeforeUpdateDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_BeforeUpdateDelegate != null && helper.m_BeforeUpdateDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -601,7 +575,7 @@ namespace MSDBGrid {
         public void add_ColResize(DBGridEvents_ColResizeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -622,15 +596,14 @@ namespace MSDBGrid {
         public void remove_ColResize(DBGridEvents_ColResizeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_ColResizeDelegate != null) 
-                                    && helper.m_ColResizeDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_ColResizeDelegate != null && helper.m_ColResizeDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -651,7 +624,7 @@ namespace MSDBGrid {
         public void add_HeadClick(DBGridEvents_HeadClickEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -672,15 +645,14 @@ namespace MSDBGrid {
         public void remove_HeadClick(DBGridEvents_HeadClickEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_HeadClickDelegate != null) 
-                                    && helper.m_HeadClickDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_HeadClickDelegate != null && helper.m_HeadClickDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -701,7 +673,7 @@ namespace MSDBGrid {
         public void add_RowColChange(DBGridEvents_RowColChangeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -722,15 +694,14 @@ namespace MSDBGrid {
         public void remove_RowColChange(DBGridEvents_RowColChangeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_RowColChangeDelegate != null) 
-                                    && helper.m_RowColChangeDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_RowColChangeDelegate != null && helper.m_RowColChangeDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -751,7 +722,7 @@ namespace MSDBGrid {
         public void add_RowResize(DBGridEvents_RowResizeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -772,15 +743,14 @@ namespace MSDBGrid {
         public void remove_RowResize(DBGridEvents_RowResizeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_RowResizeDelegate != null) 
-                                    && helper.m_RowResizeDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_RowResizeDelegate != null && helper.m_RowResizeDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -801,7 +771,7 @@ namespace MSDBGrid {
         public void add_Scroll(DBGridEvents_ScrollEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -822,15 +792,14 @@ namespace MSDBGrid {
         public void remove_Scroll(DBGridEvents_ScrollEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_ScrollDelegate != null) 
-                                    && helper.m_ScrollDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_ScrollDelegate != null && helper.m_ScrollDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -851,7 +820,7 @@ namespace MSDBGrid {
         public void add_SelChange(DBGridEvents_SelChangeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -872,15 +841,14 @@ namespace MSDBGrid {
         public void remove_SelChange(DBGridEvents_SelChangeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_SelChangeDelegate != null) 
-                                    && helper.m_SelChangeDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_SelChangeDelegate != null && helper.m_SelChangeDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -901,7 +869,7 @@ namespace MSDBGrid {
         public void add_SplitChange(DBGridEvents_SplitChangeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -922,15 +890,14 @@ namespace MSDBGrid {
         public void remove_SplitChange(DBGridEvents_SplitChangeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_SplitChangeDelegate != null) 
-                                    && helper.m_SplitChangeDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_SplitChangeDelegate != null && helper.m_SplitChangeDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -952,7 +919,7 @@ namespace MSDBGrid {
         public void add_MouseMove(DBGridEvents_MouseMoveEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -973,15 +940,14 @@ namespace MSDBGrid {
         public void remove_MouseMove(DBGridEvents_MouseMoveEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_MouseMoveDelegate != null) 
-                                    && helper.m_MouseMoveDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_MouseMoveDelegate != null && helper.m_MouseMoveDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -1002,7 +968,7 @@ namespace MSDBGrid {
         public void add_MouseDown(DBGridEvents_MouseDownEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -1023,15 +989,14 @@ namespace MSDBGrid {
         public void remove_MouseDown(DBGridEvents_MouseDownEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_MouseDownDelegate != null) 
-                                    && helper.m_MouseDownDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_MouseDownDelegate != null && helper.m_MouseDownDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -1052,7 +1017,7 @@ namespace MSDBGrid {
         public void add_MouseUp(DBGridEvents_MouseUpEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -1073,15 +1038,14 @@ namespace MSDBGrid {
         public void remove_MouseUp(DBGridEvents_MouseUpEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_MouseUpDelegate != null) 
-                                    && helper.m_MouseUpDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_MouseUpDelegate != null && helper.m_MouseUpDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -1102,7 +1066,7 @@ namespace MSDBGrid {
         public void add_KeyUp(DBGridEvents_KeyUpEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -1123,15 +1087,14 @@ namespace MSDBGrid {
         public void remove_KeyUp(DBGridEvents_KeyUpEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_KeyUpDelegate != null) 
-                                    && helper.m_KeyUpDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_KeyUpDelegate != null && helper.m_KeyUpDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -1152,7 +1115,7 @@ namespace MSDBGrid {
         public void add_KeyDown(DBGridEvents_KeyDownEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -1173,15 +1136,14 @@ namespace MSDBGrid {
         public void remove_KeyDown(DBGridEvents_KeyDownEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_KeyDownDelegate != null) 
-                                    && helper.m_KeyDownDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_KeyDownDelegate != null && helper.m_KeyDownDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -1202,7 +1164,7 @@ namespace MSDBGrid {
         public void add_KeyPress(DBGridEvents_KeyPressEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -1223,15 +1185,14 @@ namespace MSDBGrid {
         public void remove_KeyPress(DBGridEvents_KeyPressEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_KeyPressDelegate != null) 
-                                    && helper.m_KeyPressDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_KeyPressDelegate != null && helper.m_KeyPressDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -1252,7 +1213,7 @@ namespace MSDBGrid {
         public void add_Change(DBGridEvents_ChangeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -1273,15 +1234,14 @@ namespace MSDBGrid {
         public void remove_Change(DBGridEvents_ChangeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_ChangeDelegate != null) 
-                                    && helper.m_ChangeDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_ChangeDelegate != null && helper.m_ChangeDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -1303,7 +1263,7 @@ namespace MSDBGrid {
         public void add_UnboundGetRelativeBookmark(DBGridEvents_UnboundGetRelativeBookmarkEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -1324,15 +1284,14 @@ namespace MSDBGrid {
         public void remove_UnboundGetRelativeBookmark(DBGridEvents_UnboundGetRelativeBookmarkEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_UnboundGetRelativeBookmarkDelegate != null) 
-                                    && helper.m_UnboundGetRelativeBookmarkDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_UnboundGetRelativeBookmarkDelegate != null && helper.m_UnboundGetRelativeBookmarkDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -1353,7 +1312,7 @@ namespace MSDBGrid {
         public void add_UnboundReadData(DBGridEvents_UnboundReadDataEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -1374,15 +1333,14 @@ namespace MSDBGrid {
         public void remove_UnboundReadData(DBGridEvents_UnboundReadDataEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_UnboundReadDataDelegate != null) 
-                                    && helper.m_UnboundReadDataDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_UnboundReadDataDelegate != null && helper.m_UnboundReadDataDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -1403,7 +1361,7 @@ namespace MSDBGrid {
         public void add_UnboundWriteData(DBGridEvents_UnboundWriteDataEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -1424,15 +1382,14 @@ namespace MSDBGrid {
         public void remove_UnboundWriteData(DBGridEvents_UnboundWriteDataEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_UnboundWriteDataDelegate != null) 
-                                    && helper.m_UnboundWriteDataDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_UnboundWriteDataDelegate != null && helper.m_UnboundWriteDataDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -1453,7 +1410,7 @@ namespace MSDBGrid {
         public void add_UnboundAddData(DBGridEvents_UnboundAddDataEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -1474,15 +1431,14 @@ namespace MSDBGrid {
         public void remove_UnboundAddData(DBGridEvents_UnboundAddDataEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_UnboundAddDataDelegate != null) 
-                                    && helper.m_UnboundAddDataDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_UnboundAddDataDelegate != null && helper.m_UnboundAddDataDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -1503,7 +1459,7 @@ namespace MSDBGrid {
         public void add_UnboundDeleteRow(DBGridEvents_UnboundDeleteRowEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -1524,15 +1480,14 @@ namespace MSDBGrid {
         public void remove_UnboundDeleteRow(DBGridEvents_UnboundDeleteRowEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_UnboundDeleteRowDelegate != null) 
-                                    && helper.m_UnboundDeleteRowDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_UnboundDeleteRowDelegate != null && helper.m_UnboundDeleteRowDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -1553,7 +1508,7 @@ namespace MSDBGrid {
         public void add_Error(DBGridEvents_ErrorEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -1574,15 +1529,14 @@ namespace MSDBGrid {
         public void remove_Error(DBGridEvents_ErrorEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_ErrorDelegate != null) 
-                                    && helper.m_ErrorDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_ErrorDelegate != null && helper.m_ErrorDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -1603,7 +1557,7 @@ namespace MSDBGrid {
         public void add_AfterColEdit(DBGridEvents_AfterColEditEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -1624,15 +1578,14 @@ namespace MSDBGrid {
         public void remove_AfterColEdit(DBGridEvents_AfterColEditEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_AfterColEditDelegate != null) 
-                                    && helper.m_AfterColEditDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_AfterColEditDelegate != null && helper.m_AfterColEditDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -1653,7 +1606,7 @@ namespace MSDBGrid {
         public void add_BeforeColEdit(DBGridEvents_BeforeColEditEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -1674,15 +1627,14 @@ namespace MSDBGrid {
         public void remove_BeforeColEdit(DBGridEvents_BeforeColEditEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_BeforeColEditDelegate != null) 
-                                    && helper.m_BeforeColEditDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_BeforeColEditDelegate != null && helper.m_BeforeColEditDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -1703,7 +1655,7 @@ namespace MSDBGrid {
         public void add_ColEdit(DBGridEvents_ColEditEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -1724,15 +1676,14 @@ namespace MSDBGrid {
         public void remove_ColEdit(DBGridEvents_ColEditEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_ColEditDelegate != null) 
-                                    && helper.m_ColEditDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_ColEditDelegate != null && helper.m_ColEditDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -1753,7 +1704,7 @@ namespace MSDBGrid {
         public void add_ButtonClick(DBGridEvents_ButtonClickEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -1774,15 +1725,14 @@ namespace MSDBGrid {
         public void remove_ButtonClick(DBGridEvents_ButtonClickEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_ButtonClickDelegate != null) 
-                                    && helper.m_ButtonClickDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_ButtonClickDelegate != null && helper.m_ButtonClickDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -1803,7 +1753,7 @@ namespace MSDBGrid {
         public void add_OnAddNew(DBGridEvents_OnAddNewEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 DBGridEvents_SinkHelper helper = new DBGridEvents_SinkHelper();
@@ -1825,15 +1775,14 @@ namespace MSDBGrid {
         public void remove_OnAddNew(DBGridEvents_OnAddNewEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (int index = 0; (index < count); index = (index + 1)) {
-                        DBGridEvents_SinkHelper helper = ((DBGridEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                        if (((helper.m_OnAddNewDelegate != null) 
-                                    && helper.m_OnAddNewDelegate.Equals(handler))) {
+                    for (int index = 0; index < count; index++) {
+                        DBGridEvents_SinkHelper helper = (DBGridEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                        if (helper.m_OnAddNewDelegate != null && helper.m_OnAddNewDelegate.Equals(handler)) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
-                            if ((count == 1)) {
+                            if (count == 1) {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
@@ -1856,7 +1805,7 @@ namespace MSDBGrid {
             // The cast throws InvalidCastException if the object does not implement
             // IConnectionPointContainer, so a wrong object fails here rather than on the first
             // add.
-            this.m_ConnectionPointContainer = ((System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)(container));
+            this.m_ConnectionPointContainer = (System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)container;
         }
         
         public void Dispose() {

@@ -245,7 +245,7 @@ namespace MSDBGrid
 	/// Like the events interface, this is a dispatch-only COM import. The runtime supplies every
 	/// body, so the interface cannot be implemented or extended with added members.
 	/// </summary>
-	[Guid("00028C02-0000-0000-0000-000000000046"), TypeLibType((short)4240), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), ComImport]
+	[Guid("00028C02-0000-0000-0000-000000000046"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), ComImport]
 	public interface IMsDgridCtrl
 	{
 		[DispId(-552), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]

@@ -54,37 +54,37 @@ namespace MSDBGrid {
 		/// another thread while an event is being raised.
 		/// </summary>
 		public void Click() {
-			if ((this.m_ClickDelegate != null)) {
+			if (this.m_ClickDelegate != null) {
 				this.m_ClickDelegate();
 				return;
 			}
 		}
 		public void DblClick() {
-			if ((this.m_DblClickDelegate != null)) {
+			if (this.m_DblClickDelegate != null) {
 				this.m_DblClickDelegate();
 				return;
 			}
 		}
 		public void AfterColUpdate(short a) {
-			if ((this.m_AfterColUpdateDelegate != null)) {
+			if (this.m_AfterColUpdateDelegate != null) {
 				this.m_AfterColUpdateDelegate(a);
 				return;
 			}
 		}
 		public void AfterDelete() {
-			if ((this.m_AfterDeleteDelegate != null)) {
+			if (this.m_AfterDeleteDelegate != null) {
 				this.m_AfterDeleteDelegate();
 				return;
 			}
 		}
 		public void AfterInsert() {
-			if ((this.m_AfterInsertDelegate != null)) {
+			if (this.m_AfterInsertDelegate != null) {
 				this.m_AfterInsertDelegate();
 				return;
 			}
 		}
 		public void AfterUpdate() {
-			if ((this.m_AfterUpdateDelegate != null)) {
+			if (this.m_AfterUpdateDelegate != null) {
 				this.m_AfterUpdateDelegate();
 				return;
 			}
@@ -94,7 +94,7 @@ namespace MSDBGrid {
 		/// leaves in b and c is what the control sees after the call returns.
 		/// </summary>
 		public void BeforeColUpdate(short a, ref object b, ref short c) {
-			if ((this.m_BeforeColUpdateDelegate != null)) {
+			if (this.m_BeforeColUpdateDelegate != null) {
 				this.m_BeforeColUpdateDelegate(a, ref b, ref c);
 				return;
 			}
@@ -104,19 +104,19 @@ namespace MSDBGrid {
 		/// passed in.
 		/// </summary>
 		public void BeforeDelete(ref short a) {
-			if ((this.m_BeforeDeleteDelegate != null)) {
+			if (this.m_BeforeDeleteDelegate != null) {
 				this.m_BeforeDeleteDelegate(ref a);
 				return;
 			}
 		}
 		public void BeforeInsert(ref short a) {
-			if ((this.m_BeforeInsertDelegate != null)) {
+			if (this.m_BeforeInsertDelegate != null) {
 				this.m_BeforeInsertDelegate(ref a);
 				return;
 			}
 		}
 		public void BeforeUpdate(ref short a) {
-			if ((this.m_BeforeUpdateDelegate != null)) {
+			if (this.m_BeforeUpdateDelegate != null) {
 				this.m_BeforeUpdateDelegate(ref a);
 				return;
 			}
@@ -125,13 +125,13 @@ namespace MSDBGrid {
 		/// a is passed by value and b by reference, so a handler can change b but not a.
 		/// </summary>
 		public void ColResize(short a, ref short b) {
-			if ((this.m_ColResizeDelegate != null)) {
+			if (this.m_ColResizeDelegate != null) {
 				this.m_ColResizeDelegate(a, ref b);
 				return;
 			}
 		}
 		public void HeadClick(short a) {
-			if ((this.m_HeadClickDelegate != null)) {
+			if (this.m_HeadClickDelegate != null) {
 				this.m_HeadClickDelegate(a);
 				return;
 			}
@@ -141,31 +141,31 @@ namespace MSDBGrid {
 		/// delegate signature.
 		/// </summary>
 		public void RowColChange(ref object a, short b) {
-			if ((this.m_RowColChangeDelegate != null)) {
+			if (this.m_RowColChangeDelegate != null) {
 				this.m_RowColChangeDelegate(ref a, b);
 				return;
 			}
 		}
 		public void RowResize(ref short a) {
-			if ((this.m_RowResizeDelegate != null)) {
+			if (this.m_RowResizeDelegate != null) {
 				this.m_RowResizeDelegate(ref a);
 				return;
 			}
 		}
 		public void Scroll(ref short a) {
-			if ((this.m_ScrollDelegate != null)) {
+			if (this.m_ScrollDelegate != null) {
 				this.m_ScrollDelegate(ref a);
 				return;
 			}
 		}
 		public void SelChange(ref short a) {
-			if ((this.m_SelChangeDelegate != null)) {
+			if (this.m_SelChangeDelegate != null) {
 				this.m_SelChangeDelegate(ref a);
 				return;
 			}
 		}
 		public void SplitChange() {
-			if ((this.m_SplitChangeDelegate != null)) {
+			if (this.m_SplitChangeDelegate != null) {
 				this.m_SplitChangeDelegate();
 				return;
 			}
@@ -175,19 +175,19 @@ namespace MSDBGrid {
 		/// handler, so nothing the handler does is returned to the control.
 		/// </summary>
 		public void MouseMove(short a, short b, int c, int d) {
-			if ((this.m_MouseMoveDelegate != null)) {
+			if (this.m_MouseMoveDelegate != null) {
 				this.m_MouseMoveDelegate(a, b, c, d);
 				return;
 			}
 		}
 		public void MouseDown(short a, short b, int c, int d) {
-			if ((this.m_MouseDownDelegate != null)) {
+			if (this.m_MouseDownDelegate != null) {
 				this.m_MouseDownDelegate(a, b, c, d);
 				return;
 			}
 		}
 		public void MouseUp(short a, short b, int c, int d) {
-			if ((this.m_MouseUpDelegate != null)) {
+			if (this.m_MouseUpDelegate != null) {
 				this.m_MouseUpDelegate(a, b, c, d);
 				return;
 			}
@@ -197,25 +197,25 @@ namespace MSDBGrid {
 		/// the second is passed by value.
 		/// </summary>
 		public void KeyUp(ref short a, short b) {
-			if ((this.m_KeyUpDelegate != null)) {
+			if (this.m_KeyUpDelegate != null) {
 				this.m_KeyUpDelegate(ref a, b);
 				return;
 			}
 		}
 		public void KeyDown(ref short a, short b) {
-			if ((this.m_KeyDownDelegate != null)) {
+			if (this.m_KeyDownDelegate != null) {
 				this.m_KeyDownDelegate(ref a, b);
 				return;
 			}
 		}
 		public void KeyPress(ref short a) {
-			if ((this.m_KeyPressDelegate != null)) {
+			if (this.m_KeyPressDelegate != null) {
 				this.m_KeyPressDelegate(ref a);
 				return;
 			}
 		}
 		public void Change() {
-			if ((this.m_ChangeDelegate != null)) {
+			if (this.m_ChangeDelegate != null) {
 				this.m_ChangeDelegate();
 				return;
 			}
@@ -225,7 +225,7 @@ namespace MSDBGrid {
 		/// them the same way.
 		/// </summary>
 		public void UnboundGetRelativeBookmark(ref object a, int b, ref object c, ref int d) {
-			if ((this.m_UnboundGetRelativeBookmarkDelegate != null)) {
+			if (this.m_UnboundGetRelativeBookmarkDelegate != null) {
 				this.m_UnboundGetRelativeBookmarkDelegate(ref a, b, ref c, ref d);
 				return;
 			}
@@ -234,7 +234,7 @@ namespace MSDBGrid {
 		/// The RowBuffer is passed as received; only b is by reference, and c is by value.
 		/// </summary>
 		public void UnboundReadData(RowBuffer a, ref object b, bool c) {
-			if ((this.m_UnboundReadDataDelegate != null)) {
+			if (this.m_UnboundReadDataDelegate != null) {
 				this.m_UnboundReadDataDelegate(a, ref b, c);
 				return;
 			}
@@ -243,19 +243,19 @@ namespace MSDBGrid {
 		/// Only b goes back to the control; the RowBuffer reference is passed as received.
 		/// </summary>
 		public void UnboundWriteData(RowBuffer a, ref object b) {
-			if ((this.m_UnboundWriteDataDelegate != null)) {
+			if (this.m_UnboundWriteDataDelegate != null) {
 				this.m_UnboundWriteDataDelegate(a, ref b);
 				return;
 			}
 		}
 		public void UnboundAddData(RowBuffer a, ref object b) {
-			if ((this.m_UnboundAddDataDelegate != null)) {
+			if (this.m_UnboundAddDataDelegate != null) {
 				this.m_UnboundAddDataDelegate(a, ref b);
 				return;
 			}
 		}
 		public void UnboundDeleteRow(ref object a) {
-			if ((this.m_UnboundDeleteRowDelegate != null)) {
+			if (this.m_UnboundDeleteRowDelegate != null) {
 				this.m_UnboundDeleteRowDelegate(ref a);
 				return;
 			}
@@ -264,13 +264,13 @@ namespace MSDBGrid {
 		/// b is by reference so a handler can send a value back with the error; a is by value.
 		/// </summary>
 		public void Error(short a, ref short b) {
-			if ((this.m_ErrorDelegate != null)) {
+			if (this.m_ErrorDelegate != null) {
 				this.m_ErrorDelegate(a, ref b);
 				return;
 			}
 		}
 		public void AfterColEdit(short a) {
-			if ((this.m_AfterColEditDelegate != null)) {
+			if (this.m_AfterColEditDelegate != null) {
 				this.m_AfterColEditDelegate(a);
 				return;
 			}
@@ -280,25 +280,25 @@ namespace MSDBGrid {
 		/// to the control.
 		/// </summary>
 		public void BeforeColEdit(short a, short b, ref short c) {
-			if ((this.m_BeforeColEditDelegate != null)) {
+			if (this.m_BeforeColEditDelegate != null) {
 				this.m_BeforeColEditDelegate(a, b, ref c);
 				return;
 			}
 		}
 		public void ColEdit(short a) {
-			if ((this.m_ColEditDelegate != null)) {
+			if (this.m_ColEditDelegate != null) {
 				this.m_ColEditDelegate(a);
 				return;
 			}
 		}
 		public void ButtonClick(short a) {
-			if ((this.m_ButtonClickDelegate != null)) {
+			if (this.m_ButtonClickDelegate != null) {
 				this.m_ButtonClickDelegate(a);
 				return;
 			}
 		}
 		public void OnAddNew() {
-			if ((this.m_OnAddNewDelegate != null)) {
+			if (this.m_OnAddNewDelegate != null) {
 				this.m_OnAddNewDelegate();
 				return;
 			}

@@ -9,7 +9,7 @@ namespace MSDBGrid
     /// Dispatch-only wrapper: every member goes through IDispatch.Invoke by the DispId shown, so
     /// each DispId must stay as it is, while member order and names do not affect the calls.
     /// </summary>
-    [ComImport, TypeLibType(0x1000), Guid("00028C31-0000-0000-0000-000000000046"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("00028C31-0000-0000-0000-000000000046"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface RowBuffer
     {
         [DispId(2)]
@@ -54,7 +54,7 @@ namespace MSDBGrid
         dbgVertical = 2
     }
 
-    [ComImport, TypeLibType(0x1000), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("00028C0B-0000-0000-0000-000000000046")]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("00028C0B-0000-0000-0000-000000000046")]
     public interface SelBookmarks : IEnumerable
     {
         [DispId(0x7d2)]
@@ -88,7 +88,7 @@ namespace MSDBGrid
     /// <summary>
     /// One pane of the grid; its settings apply only to this split, not to the whole control.
     /// </summary>
-    [ComImport, Guid("00028C0C-0000-0000-0000-000000000046"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(0x1000)]
+    [ComImport, Guid("00028C0C-0000-0000-0000-000000000046"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface Split
     {
         [DispId(1)]
@@ -174,7 +174,7 @@ namespace MSDBGrid
         dbgScalable = 0
     }
 
-    [ComImport, Guid("00028C09-0000-0000-0000-000000000046"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(0x1000)]
+    [ComImport, Guid("00028C09-0000-0000-0000-000000000046"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface Splits : IEnumerable
     {
         [DispId(0x7d2)]
@@ -222,7 +222,7 @@ namespace MSDBGrid
     /// TypeLibType 0x10 marks these enums as hidden in the type library; the unprefixed enums above
     /// carry the same values under the dbg names.
     /// </summary>
-    [TypeLibType((short) 0x10)]
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public enum enumAddNewModeConstants
     {
         _AddNewCurrent = 1,
@@ -230,7 +230,7 @@ namespace MSDBGrid
         _NoAddNew = 0
     }
 
-    [TypeLibType((short) 0x10)]
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public enum enumAlignmentConstants
     {
         _Center = 2,
@@ -239,28 +239,28 @@ namespace MSDBGrid
         _Right = 1
     }
 
-    [TypeLibType((short) 0x10)]
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public enum enumAppearanceConstants
     {
         _3D = 1,
         _Flat = 0
     }
 
-    [TypeLibType((short) 0x10)]
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public enum enumBorderStyleConstants
     {
         _FixedSingle = 1,
         _None = 0
     }
 
-    [TypeLibType((short) 0x10)]
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public enum enumDataModeConstants
     {
         _Bound = 0,
         _Unbound = 1
     }
 
-    [TypeLibType((short) 0x10)]
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public enum enumDividerStyleConstants
     {
         _BlackLine = 1,
@@ -276,7 +276,7 @@ namespace MSDBGrid
     /// Error codes the control raises; when one reaches managed code as a COMException, compare
     /// these values against the code carried in it.
     /// </summary>
-    [TypeLibType((short) 0x10)]
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public enum enumErrorConstants
     {
         _ADDCELLCOND = 0x186c,
@@ -319,7 +319,7 @@ namespace MSDBGrid
     /// Used by Split.MarqueeStyle; the numbers are not in display order, so match by name rather
     /// than by comparing values.
     /// </summary>
-    [TypeLibType((short) 0x10)]
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public enum enumMarqueeStyleConstants
     {
         _DottedCellBorder = 0,
@@ -335,7 +335,7 @@ namespace MSDBGrid
     /// Same values as ScrollBarsConstants; Split.ScrollBars is typed with this enum, so cast when
     /// moving between the two.
     /// </summary>
-    [TypeLibType((short) 0x10)]
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public enum enumScrollBarsConstants
     {
         _Automatic = 4,
@@ -349,7 +349,7 @@ namespace MSDBGrid
     /// Same values as SplitSizeModeConstants and typed into Split.SizeMode; _Scalable is 0 and so
     /// is the default of an uninitialised value.
     /// </summary>
-    [TypeLibType((short) 0x10)]
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public enum enumSplitSizeModeConstants
     {
         _Exact = 1,
@@ -357,7 +357,7 @@ namespace MSDBGrid
         _Scalable = 0
     }
 
-    [TypeLibType((short) 0x10)]
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public enum enumTabActionConstants
     {
         _ColumnNavigation = 1,
