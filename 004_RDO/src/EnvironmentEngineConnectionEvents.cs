@@ -29,19 +29,19 @@ namespace RDO {
         /// has a null delegate here and does nothing.
         /// </summary>
         public void BeginTrans() {
-            if ((this.m_BeginTransDelegate != null)) {
+            if (this.m_BeginTransDelegate != null) {
                 this.m_BeginTransDelegate();
             }
         }
         
         public void CommitTrans() {
-            if ((this.m_CommitTransDelegate != null)) {
+            if (this.m_CommitTransDelegate != null) {
                 this.m_CommitTransDelegate();
             }
         }
         
         public void RollbackTrans() {
-            if ((this.m_RollbackTransDelegate != null)) {
+            if (this.m_RollbackTransDelegate != null) {
                 this.m_RollbackTransDelegate();
             }
         }
@@ -89,27 +89,11 @@ namespace RDO {
         /// </summary>
         private void Init() {
             System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint = null;
-            System.Guid eventsGuid = new System.Guid(new byte[] {
-                        (byte)188,
-                        (byte)223,
-                        (byte)57,
-                        (byte)139,
-                        (byte)71,
-                        (byte)54,
-                        (byte)207,
-                        (byte)17,
-                        (byte)129,
-                        (byte)74,
-                        (byte)0,
-                        (byte)170,
-                        (byte)0,
-                        (byte)164,
-                        (byte)12,
-                        (byte)37});
+            System.Guid eventsGuid = new System.Guid("8B39DFBC-3647-11CF-814A-00AA00A40C25");
             // FindConnectionPoint throws a COMException if the source has no such connection
             // point. m_ConnectionPoint then stays null and no handler is added.
             this.m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
-            this.m_ConnectionPoint = ((System.Runtime.InteropServices.ComTypes.IConnectionPoint)(connectionPoint));
+            this.m_ConnectionPoint = connectionPoint;
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
         
@@ -118,21 +102,21 @@ namespace RDO {
             // against the others.
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 int cookie  = 0;
                 rdoEnvironmentEvents_SinkHelper sinkHelper  = new rdoEnvironmentEvents_SinkHelper();
                 // Advise runs before the helper joins the list, so if it throws, the list is left
                 // unchanged.
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 sinkHelper.m_dwCookie = cookie;
                 // The delegate is stored after Advise. An event raised in between reaches a helper
                 // whose field is still null and is skipped.
                 sinkHelper.m_BeginTransDelegate = value;
                 // Adding the same delegate twice creates two helpers and two registrations. The
                 // handler then runs twice per event and needs two removes.
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -144,27 +128,25 @@ namespace RDO {
             try {
                 // The list is null when nothing was added or after the last helper went. Removal
                 // is then a no-op.
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     // count is read before RemoveAt and counts helpers of all three events.
                     // Example: one BeginTrans and one CommitTrans handler give a count of 2.
                     int count  = this.m_aEventSinkHelpers.Count;
                     int index  = 0;
-                    if ((0 < count)) {
+                    if (0 < count) {
                         do {
-                            rdoEnvironmentEvents_SinkHelper sinkHelper  = ((rdoEnvironmentEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
+                            rdoEnvironmentEvents_SinkHelper sinkHelper  = (rdoEnvironmentEvents_SinkHelper)this.m_aEventSinkHelpers[index];
                             // Matching uses delegate Equals, so a separate delegate for the same
                             // target and method also matches. Only the first match is removed, and
                             // a null value never matches.
-                            if ((((sinkHelper.m_BeginTransDelegate != null) 
-                                        && (((object)(sinkHelper.m_BeginTransDelegate)).Equals(((object)(value))) != false)) 
-                                        == true)) {
+                            if (sinkHelper.m_BeginTransDelegate != null && sinkHelper.m_BeginTransDelegate.Equals(value)) {
                                 // The loop breaks right after RemoveAt, so it never reads the
                                 // shifted list.
                                 this.m_aEventSinkHelpers.RemoveAt(index);
                                 this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
                                 // Other helpers still hold registrations, so the connection point
                                 // must stay live.
-                                if ((count > 1)) {
+                                if (count > 1) {
                                     break;
                                 }
                                 // The removed helper was the last one, so the connection point is
@@ -177,9 +159,9 @@ namespace RDO {
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            index = (index + 1);
+                            index++;
                         }
-                        while ((count > index));
+                        while (count > index);
                     }
                 }
             }
@@ -191,15 +173,15 @@ namespace RDO {
         public void add_CommitTrans(rdoEnvironmentEvents_CommitTransEventHandler value) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 int cookie  = 0;
                 rdoEnvironmentEvents_SinkHelper sinkHelper  = new rdoEnvironmentEvents_SinkHelper();
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_CommitTransDelegate = value;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -213,18 +195,16 @@ namespace RDO {
         public void remove_CommitTrans(rdoEnvironmentEvents_CommitTransEventHandler value) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count  = this.m_aEventSinkHelpers.Count;
                     int index  = 0;
-                    if ((0 < count)) {
+                    if (0 < count) {
                         do {
-                            rdoEnvironmentEvents_SinkHelper sinkHelper  = ((rdoEnvironmentEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                            if ((((sinkHelper.m_CommitTransDelegate != null) 
-                                        && (((object)(sinkHelper.m_CommitTransDelegate)).Equals(((object)(value))) != false)) 
-                                        == true)) {
+                            rdoEnvironmentEvents_SinkHelper sinkHelper  = (rdoEnvironmentEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                            if (sinkHelper.m_CommitTransDelegate != null && sinkHelper.m_CommitTransDelegate.Equals(value)) {
                                 this.m_aEventSinkHelpers.RemoveAt(index);
                                 this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
-                                if ((count > 1)) {
+                                if (count > 1) {
                                     break;
                                 }
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -232,9 +212,9 @@ namespace RDO {
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            index = (index + 1);
+                            index++;
                         }
-                        while ((count > index));
+                        while (count > index);
                     }
                 }
             }
@@ -246,15 +226,15 @@ namespace RDO {
         public void add_RollbackTrans(rdoEnvironmentEvents_RollbackTransEventHandler value) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 int cookie  = 0;
                 rdoEnvironmentEvents_SinkHelper sinkHelper  = new rdoEnvironmentEvents_SinkHelper();
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_RollbackTransDelegate = value;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -268,18 +248,16 @@ namespace RDO {
         public void remove_RollbackTrans(rdoEnvironmentEvents_RollbackTransEventHandler value) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count  = this.m_aEventSinkHelpers.Count;
                     int index  = 0;
-                    if ((0 < count)) {
+                    if (0 < count) {
                         do {
-                            rdoEnvironmentEvents_SinkHelper sinkHelper  = ((rdoEnvironmentEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                            if ((((sinkHelper.m_RollbackTransDelegate != null) 
-                                        && (((object)(sinkHelper.m_RollbackTransDelegate)).Equals(((object)(value))) != false)) 
-                                        == true)) {
+                            rdoEnvironmentEvents_SinkHelper sinkHelper  = (rdoEnvironmentEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                            if (sinkHelper.m_RollbackTransDelegate != null && sinkHelper.m_RollbackTransDelegate.Equals(value)) {
                                 this.m_aEventSinkHelpers.RemoveAt(index);
                                 this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
-                                if ((count > 1)) {
+                                if (count > 1) {
                                     break;
                                 }
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -287,9 +265,9 @@ namespace RDO {
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            index = (index + 1);
+                            index++;
                         }
-                        while ((count > index));
+                        while (count > index);
                     }
                 }
             }
@@ -303,7 +281,7 @@ namespace RDO {
         /// is advised until the first add_.
         /// </summary>
         public rdoEnvironmentEvents_EventProvider(object obj) {
-            this.m_ConnectionPointContainer = ((System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)(obj));
+            this.m_ConnectionPointContainer = (System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)obj;
         }
         
         /// <summary>
@@ -335,7 +313,7 @@ namespace RDO {
         public int m_dwCookie;
         
         public void InfoMessage() {
-            if ((this.m_InfoMessageDelegate != null)) {
+            if (this.m_InfoMessageDelegate != null) {
                 this.m_InfoMessageDelegate();
             }
         }
@@ -363,25 +341,9 @@ namespace RDO {
         /// </summary>
         private void Init() {
             System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint = null;
-            System.Guid eventsGuid = new System.Guid(new byte[] {
-                        (byte)67,
-                        (byte)134,
-                        (byte)0,
-                        (byte)238,
-                        (byte)168,
-                        (byte)100,
-                        (byte)206,
-                        (byte)17,
-                        (byte)146,
-                        (byte)15,
-                        (byte)8,
-                        (byte)0,
-                        (byte)43,
-                        (byte)54,
-                        (byte)154,
-                        (byte)51});
+            System.Guid eventsGuid = new System.Guid("EE008643-64A8-11CE-920F-08002B369A33");
             this.m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
-            this.m_ConnectionPoint = ((System.Runtime.InteropServices.ComTypes.IConnectionPoint)(connectionPoint));
+            this.m_ConnectionPoint = connectionPoint;
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
         
@@ -391,15 +353,15 @@ namespace RDO {
         public void add_InfoMessage(rdoEngineEvents_InfoMessageEventHandler value) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 int cookie  = 0;
                 rdoEngineEvents_SinkHelper sinkHelper  = new rdoEngineEvents_SinkHelper();
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_InfoMessageDelegate = value;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -413,20 +375,18 @@ namespace RDO {
         public void remove_InfoMessage(rdoEngineEvents_InfoMessageEventHandler value) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count  = this.m_aEventSinkHelpers.Count;
                     int index  = 0;
-                    if ((0 < count)) {
+                    if (0 < count) {
                         do {
-                            rdoEngineEvents_SinkHelper sinkHelper  = ((rdoEngineEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                            if ((((sinkHelper.m_InfoMessageDelegate != null) 
-                                        && (((object)(sinkHelper.m_InfoMessageDelegate)).Equals(((object)(value))) != false)) 
-                                        == true)) {
+                            rdoEngineEvents_SinkHelper sinkHelper  = (rdoEngineEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                            if (sinkHelper.m_InfoMessageDelegate != null && sinkHelper.m_InfoMessageDelegate.Equals(value)) {
                                 this.m_aEventSinkHelpers.RemoveAt(index);
                                 this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
                                 // More InfoMessage handlers remain registered, so the connection
                                 // point is kept.
-                                if ((count > 1)) {
+                                if (count > 1) {
                                     break;
                                 }
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -434,9 +394,9 @@ namespace RDO {
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            index = (index + 1);
+                            index++;
                         }
-                        while ((count > index));
+                        while (count > index);
                     }
                 }
             }
@@ -446,7 +406,7 @@ namespace RDO {
         }
         
         public rdoEngineEvents_EventProvider(object obj) {
-            this.m_ConnectionPointContainer = ((System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)(obj));
+            this.m_ConnectionPointContainer = (System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)obj;
         }
         
         public void Dispose() {
@@ -483,7 +443,7 @@ namespace RDO {
         public int m_dwCookie;
         
         public void Connect(bool Connected) {
-            if ((this.m_ConnectDelegate != null)) {
+            if (this.m_ConnectDelegate != null) {
                 this.m_ConnectDelegate(Connected);
             }
         }
@@ -493,19 +453,19 @@ namespace RDO {
         /// With no handler they return unchanged.
         /// </summary>
         public void BeforeConnect(ref string Name, ref object CP) {
-            if ((this.m_BeforeConnectDelegate != null)) {
+            if (this.m_BeforeConnectDelegate != null) {
                 this.m_BeforeConnectDelegate(ref Name, ref CP);
             }
         }
         
         public void Disconnect() {
-            if ((this.m_DisconnectDelegate != null)) {
+            if (this.m_DisconnectDelegate != null) {
                 this.m_DisconnectDelegate();
             }
         }
         
         public void QueryComplete(RDO.rdoQuery ry, bool Success) {
-            if ((this.m_QueryCompleteDelegate != null)) {
+            if (this.m_QueryCompleteDelegate != null) {
                 this.m_QueryCompleteDelegate(ry, Success);
             }
         }
@@ -515,7 +475,7 @@ namespace RDO {
         /// no handler it keeps the value the source passed in.
         /// </summary>
         public void QueryTimeout(RDO.rdoQuery ry, ref bool Cancel) {
-            if ((this.m_QueryTimeoutDelegate != null)) {
+            if (this.m_QueryTimeoutDelegate != null) {
                 this.m_QueryTimeoutDelegate(ry, ref Cancel);
             }
         }
@@ -524,7 +484,7 @@ namespace RDO {
         /// Cancel flows back to the COM caller the same way as in QueryTimeout.
         /// </summary>
         public void WillExecute(RDO.rdoQuery ry, ref bool Cancel) {
-            if ((this.m_WillExecuteDelegate != null)) {
+            if (this.m_WillExecuteDelegate != null) {
                 this.m_WillExecuteDelegate(ry, ref Cancel);
             }
         }
@@ -557,25 +517,9 @@ namespace RDO {
         /// </summary>
         private void Init() {
             System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint = null;
-            System.Guid eventsGuid = new System.Guid(new byte[] {
-                        (byte)189,
-                        (byte)223,
-                        (byte)57,
-                        (byte)139,
-                        (byte)71,
-                        (byte)54,
-                        (byte)207,
-                        (byte)17,
-                        (byte)129,
-                        (byte)74,
-                        (byte)0,
-                        (byte)170,
-                        (byte)0,
-                        (byte)164,
-                        (byte)12,
-                        (byte)37});
+            System.Guid eventsGuid = new System.Guid("8B39DFBD-3647-11CF-814A-00AA00A40C25");
             this.m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
-            this.m_ConnectionPoint = ((System.Runtime.InteropServices.ComTypes.IConnectionPoint)(connectionPoint));
+            this.m_ConnectionPoint = connectionPoint;
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
         
@@ -586,15 +530,15 @@ namespace RDO {
         public void add_Connect(rdoConnectionEvents_ConnectEventHandler value) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 int cookie  = 0;
                 rdoConnectionEvents_SinkHelper sinkHelper  = new rdoConnectionEvents_SinkHelper();
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_ConnectDelegate = value;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -608,20 +552,18 @@ namespace RDO {
         public void remove_Connect(rdoConnectionEvents_ConnectEventHandler value) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count  = this.m_aEventSinkHelpers.Count;
                     int index  = 0;
-                    if ((0 < count)) {
+                    if (0 < count) {
                         do {
-                            rdoConnectionEvents_SinkHelper sinkHelper  = ((rdoConnectionEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                            if ((((sinkHelper.m_ConnectDelegate != null) 
-                                        && (((object)(sinkHelper.m_ConnectDelegate)).Equals(((object)(value))) != false)) 
-                                        == true)) {
+                            rdoConnectionEvents_SinkHelper sinkHelper  = (rdoConnectionEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                            if (sinkHelper.m_ConnectDelegate != null && sinkHelper.m_ConnectDelegate.Equals(value)) {
                                 this.m_aEventSinkHelpers.RemoveAt(index);
                                 this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
                                 // Other helpers, of this or another connection event, are still
                                 // advised.
-                                if ((count > 1)) {
+                                if (count > 1) {
                                     break;
                                 }
                                 // This was the only helper left of any kind, so the connection
@@ -631,9 +573,9 @@ namespace RDO {
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            index = (index + 1);
+                            index++;
                         }
-                        while ((count > index));
+                        while (count > index);
                     }
                 }
             }
@@ -645,15 +587,15 @@ namespace RDO {
         public void add_BeforeConnect(rdoConnectionEvents_BeforeConnectEventHandler value) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 int cookie  = 0;
                 rdoConnectionEvents_SinkHelper sinkHelper  = new rdoConnectionEvents_SinkHelper();
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_BeforeConnectDelegate = value;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -667,18 +609,16 @@ namespace RDO {
         public void remove_BeforeConnect(rdoConnectionEvents_BeforeConnectEventHandler value) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count  = this.m_aEventSinkHelpers.Count;
                     int index  = 0;
-                    if ((0 < count)) {
+                    if (0 < count) {
                         do {
-                            rdoConnectionEvents_SinkHelper sinkHelper  = ((rdoConnectionEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                            if ((((sinkHelper.m_BeforeConnectDelegate != null) 
-                                        && (((object)(sinkHelper.m_BeforeConnectDelegate)).Equals(((object)(value))) != false)) 
-                                        == true)) {
+                            rdoConnectionEvents_SinkHelper sinkHelper  = (rdoConnectionEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                            if (sinkHelper.m_BeforeConnectDelegate != null && sinkHelper.m_BeforeConnectDelegate.Equals(value)) {
                                 this.m_aEventSinkHelpers.RemoveAt(index);
                                 this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
-                                if ((count > 1)) {
+                                if (count > 1) {
                                     break;
                                 }
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -686,9 +626,9 @@ namespace RDO {
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            index = (index + 1);
+                            index++;
                         }
-                        while ((count > index));
+                        while (count > index);
                     }
                 }
             }
@@ -700,15 +640,15 @@ namespace RDO {
         public void add_Disconnect(rdoConnectionEvents_DisconnectEventHandler value) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 int cookie  = 0;
                 rdoConnectionEvents_SinkHelper sinkHelper  = new rdoConnectionEvents_SinkHelper();
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_DisconnectDelegate = value;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -722,18 +662,16 @@ namespace RDO {
         public void remove_Disconnect(rdoConnectionEvents_DisconnectEventHandler value) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count  = this.m_aEventSinkHelpers.Count;
                     int index  = 0;
-                    if ((0 < count)) {
+                    if (0 < count) {
                         do {
-                            rdoConnectionEvents_SinkHelper sinkHelper  = ((rdoConnectionEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                            if ((((sinkHelper.m_DisconnectDelegate != null) 
-                                        && (((object)(sinkHelper.m_DisconnectDelegate)).Equals(((object)(value))) != false)) 
-                                        == true)) {
+                            rdoConnectionEvents_SinkHelper sinkHelper  = (rdoConnectionEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                            if (sinkHelper.m_DisconnectDelegate != null && sinkHelper.m_DisconnectDelegate.Equals(value)) {
                                 this.m_aEventSinkHelpers.RemoveAt(index);
                                 this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
-                                if ((count > 1)) {
+                                if (count > 1) {
                                     break;
                                 }
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -741,9 +679,9 @@ namespace RDO {
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            index = (index + 1);
+                            index++;
                         }
-                        while ((count > index));
+                        while (count > index);
                     }
                 }
             }
@@ -755,15 +693,15 @@ namespace RDO {
         public void add_QueryComplete(rdoConnectionEvents_QueryCompleteEventHandler value) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 int cookie  = 0;
                 rdoConnectionEvents_SinkHelper sinkHelper  = new rdoConnectionEvents_SinkHelper();
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_QueryCompleteDelegate = value;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -777,18 +715,16 @@ namespace RDO {
         public void remove_QueryComplete(rdoConnectionEvents_QueryCompleteEventHandler value) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count  = this.m_aEventSinkHelpers.Count;
                     int index  = 0;
-                    if ((0 < count)) {
+                    if (0 < count) {
                         do {
-                            rdoConnectionEvents_SinkHelper sinkHelper  = ((rdoConnectionEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                            if ((((sinkHelper.m_QueryCompleteDelegate != null) 
-                                        && (((object)(sinkHelper.m_QueryCompleteDelegate)).Equals(((object)(value))) != false)) 
-                                        == true)) {
+                            rdoConnectionEvents_SinkHelper sinkHelper  = (rdoConnectionEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                            if (sinkHelper.m_QueryCompleteDelegate != null && sinkHelper.m_QueryCompleteDelegate.Equals(value)) {
                                 this.m_aEventSinkHelpers.RemoveAt(index);
                                 this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
-                                if ((count > 1)) {
+                                if (count > 1) {
                                     break;
                                 }
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -796,9 +732,9 @@ namespace RDO {
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            index = (index + 1);
+                            index++;
                         }
-                        while ((count > index));
+                        while (count > index);
                     }
                 }
             }
@@ -810,15 +746,15 @@ namespace RDO {
         public void add_QueryTimeout(rdoConnectionEvents_QueryTimeoutEventHandler value) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 int cookie  = 0;
                 rdoConnectionEvents_SinkHelper sinkHelper  = new rdoConnectionEvents_SinkHelper();
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_QueryTimeoutDelegate = value;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -832,18 +768,16 @@ namespace RDO {
         public void remove_QueryTimeout(rdoConnectionEvents_QueryTimeoutEventHandler value) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count  = this.m_aEventSinkHelpers.Count;
                     int index  = 0;
-                    if ((0 < count)) {
+                    if (0 < count) {
                         do {
-                            rdoConnectionEvents_SinkHelper sinkHelper  = ((rdoConnectionEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                            if ((((sinkHelper.m_QueryTimeoutDelegate != null) 
-                                        && (((object)(sinkHelper.m_QueryTimeoutDelegate)).Equals(((object)(value))) != false)) 
-                                        == true)) {
+                            rdoConnectionEvents_SinkHelper sinkHelper  = (rdoConnectionEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                            if (sinkHelper.m_QueryTimeoutDelegate != null && sinkHelper.m_QueryTimeoutDelegate.Equals(value)) {
                                 this.m_aEventSinkHelpers.RemoveAt(index);
                                 this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
-                                if ((count > 1)) {
+                                if (count > 1) {
                                     break;
                                 }
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -851,9 +785,9 @@ namespace RDO {
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            index = (index + 1);
+                            index++;
                         }
-                        while ((count > index));
+                        while (count > index);
                     }
                 }
             }
@@ -865,15 +799,15 @@ namespace RDO {
         public void add_WillExecute(rdoConnectionEvents_WillExecuteEventHandler value) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_ConnectionPoint == null)) {
+                if (this.m_ConnectionPoint == null) {
                     this.Init();
                 }
                 int cookie  = 0;
                 rdoConnectionEvents_SinkHelper sinkHelper  = new rdoConnectionEvents_SinkHelper();
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_WillExecuteDelegate = value;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -887,18 +821,16 @@ namespace RDO {
         public void remove_WillExecute(rdoConnectionEvents_WillExecuteEventHandler value) {
             System.Threading.Monitor.Enter(this);
             try {
-                if ((this.m_aEventSinkHelpers != null)) {
+                if (this.m_aEventSinkHelpers != null) {
                     int count  = this.m_aEventSinkHelpers.Count;
                     int index  = 0;
-                    if ((0 < count)) {
+                    if (0 < count) {
                         do {
-                            rdoConnectionEvents_SinkHelper sinkHelper  = ((rdoConnectionEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
-                            if ((((sinkHelper.m_WillExecuteDelegate != null) 
-                                        && (((object)(sinkHelper.m_WillExecuteDelegate)).Equals(((object)(value))) != false)) 
-                                        == true)) {
+                            rdoConnectionEvents_SinkHelper sinkHelper  = (rdoConnectionEvents_SinkHelper)this.m_aEventSinkHelpers[index];
+                            if (sinkHelper.m_WillExecuteDelegate != null && sinkHelper.m_WillExecuteDelegate.Equals(value)) {
                                 this.m_aEventSinkHelpers.RemoveAt(index);
                                 this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
-                                if ((count > 1)) {
+                                if (count > 1) {
                                     break;
                                 }
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -906,9 +838,9 @@ namespace RDO {
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            index = (index + 1);
+                            index++;
                         }
-                        while ((count > index));
+                        while (count > index);
                     }
                 }
             }
@@ -922,7 +854,7 @@ namespace RDO {
         /// IConnectionPointContainer.
         /// </summary>
         public rdoConnectionEvents_EventProvider(object obj) {
-            this.m_ConnectionPointContainer = ((System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)(obj));
+            this.m_ConnectionPointContainer = (System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)obj;
         }
         
         /// <summary>
@@ -954,7 +886,7 @@ namespace RDO {
         public int m_dwCookie;
         
         public void DataChanged() {
-            if ((this.m_DataChangedDelegate != null)) {
+            if (this.m_DataChangedDelegate != null) {
                 this.m_DataChangedDelegate();
             }
         }
@@ -964,7 +896,7 @@ namespace RDO {
         /// cancel the change. With no handler both return as the source passed them.
         /// </summary>
         public void WillChangeData(ref object NewValue, ref bool Cancel) {
-            if ((this.m_WillChangeDataDelegate != null)) {
+            if (this.m_WillChangeDataDelegate != null) {
                 this.m_WillChangeDataDelegate(ref NewValue, ref Cancel);
             }
         }
