@@ -45,7 +45,7 @@ Friend Class Form1
         InitializeComponent()
     End Sub
 
-    Const Modal_Renamed As Short = 1
+    Const ShowModal As Short = 1
     Const Modeless As Short = 0
 
 
@@ -154,8 +154,7 @@ Friend Class Form1
             G = gp_clr(GpAdrsBuf)
         Else
             GpAdrsBuf = ""
-            Dim tmpstr2 As String = ""
-            G = gp_clr(tmpstr2) '  (GPIB Address)
+            G = gp_clr("") '  (GPIB Address)
         End If
 
         ' check the return value
@@ -181,8 +180,7 @@ Friend Class Form1
     '       Act on a Click Event of GPIB Parametor Set on screen
     '*************************************************************************
     Private Sub IDB_PARAM_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles IDB_PARAM.Click
-        ' The literal 1 equals Modal_Renamed.
-        ShowForm(Form2.DefInstance, 1, Me)
+        ShowForm(Form2.DefInstance, ShowModal, Me)
     End Sub
 
     '*************************************************************************
@@ -285,7 +283,7 @@ Friend Class Form1
         System.Windows.Forms.Application.DoEvents()
         ' initialise the variable
         For I = 0 To 15
-            C_spr(0) = 0
+            C_spr(I) = 0
         Next I
 
         ' call gp_srqCheck() entry
@@ -346,10 +344,7 @@ Friend Class Form1
             IDT_STATUS.Text = ""
             Exit Sub
         End If
-        ' MsgBox returns a MsgBoxResult; it is narrowed to Short and compared with
-        ' MsgBoxResult.No.
-        Dim button As Short = CShort(MsgBox("ファイルデータ[" & Str(files) & "]Byteを送信します。", MsgBoxStyle.YesNo, "GPIBコントロール"))
-        If button = MsgBoxResult.No Then
+        If MsgBox("ファイルデータ[" & Str(files) & "]Byteを送信します。", MsgBoxStyle.YesNo, "GPIBコントロール") = MsgBoxResult.No Then
             IDT_STATUS.Text = ""
             Exit Sub
         End If
@@ -399,9 +394,8 @@ Friend Class Form1
     End Sub
 
     Private Sub IDCANCEL_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles IDCANCEL.Click
-        Dim myadrs As String = ""
         ' gp_lcl is called before the form closes.
-        gp_lcl(myadrs)
+        gp_lcl("")
         Form1.DefInstance.Close()
     End Sub
 
@@ -410,7 +404,6 @@ Friend Class Form1
     '*************************************************************************
     Private Function TxCmd() As Short
         Dim G_wrt As Integer
-        Dim length As Integer
         Dim myStr As String
         IDT_STATUS.Text = "送信中・・・"
 
@@ -418,7 +411,6 @@ Friend Class Form1
         ' The combo box text is sent, so a typed command goes out as well as the preset ones.
         myStr = IDC_TXDATA.Text
         ' call gp_wrt() entry
-        length = Len(myStr)
         G_wrt = gp_wrt(GpAdrsBuf, myStr)
         ' check the return value
 
