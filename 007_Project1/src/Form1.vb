@@ -304,8 +304,8 @@ Friend Class Form1
 		Dim j As Integer
 		Dim limitv As Double
 		
-        Dim RedPen As Pen = New Pen(System.Drawing.Color.FromArgb(CType(132, Byte), CType(35, Byte), CType(29, Byte)), 2)
-        Dim BluePen As Pen = New Pen(System.Drawing.Color.FromArgb(CType(0, Byte), CType(73, Byte), CType(107, Byte)), 2)
+        Dim RedPen As Pen = New Pen(System.Drawing.Color.FromArgb(132, 35, 29), 2)
+        Dim BluePen As Pen = New Pen(System.Drawing.Color.FromArgb(0, 73, 107), 2)
 		
 		'幅・高さ
 		Dim width As Integer = IDP_GRAPH.ClientRectangle.Width
@@ -495,11 +495,11 @@ Friend Class Form1
         Dim i As Integer
         Dim numGrid As Integer = 5
 
-        Dim semitransBrush As New SolidBrush(Color.FromArgb(CType(CType(100, Byte), Integer), CType(CType(150, Byte), Integer), CType(CType(150, Byte), Integer), CType(CType(150, Byte), Integer)))
+        Dim semitransBrush As New SolidBrush(Color.FromArgb(100, 150, 150, 150))
 
         Dim gridPen As New Pen(Color.Black, 2)
         gridPen.DashStyle = Drawing2D.DashStyle.Dot
-        Dim framePen As New Pen(Color.FromArgb(CType(CType(170, Byte), Integer), CType(CType(170, Byte), Integer), CType(CType(170, Byte), Integer)), 2)
+        Dim framePen As New Pen(Color.FromArgb(170, 170, 170), 2)
 
         Dim sampleRect As Rectangle
         sampleRect.X = 0
@@ -527,7 +527,7 @@ Friend Class Form1
     ''' </summary>
     Private Sub IDP_BAR1_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles IDP_BAR1.Paint
         Dim myGraphics As Graphics = e.Graphics
-        Dim semitransBrush As New SolidBrush(Color.FromArgb(CType(CType(100, Byte), Integer), CType(CType(132, Byte), Integer), CType(CType(35, Byte), Integer), CType(CType(29, Byte), Integer)))
+        Dim semitransBrush As New SolidBrush(Color.FromArgb(100, 132, 35, 29))
         Dim sampleRect As Rectangle
         sampleRect.X = 0
         sampleRect.Y = 0
@@ -541,7 +541,7 @@ Friend Class Form1
     ''' </summary>
     Private Sub IDP_BAR2_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles IDP_BAR2.Paint
         Dim myGraphics As Graphics = e.Graphics
-        Dim semitransBrush As New SolidBrush(Color.FromArgb(CType(CType(100, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(73, Byte), Integer), CType(CType(107, Byte), Integer)))
+        Dim semitransBrush As New SolidBrush(Color.FromArgb(100, 0, 73, 107))
         Dim sampleRect As Rectangle
         sampleRect.X = 0
         sampleRect.Y = 0

@@ -10,7 +10,7 @@ Friend Class HP3478
     Private Sub End3478_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles End3478.Click
         Status = U2GPIBAX.gplcl("")
         If Status <> 0 Then
-            ERROR_Renamed.Text = "U2GPIBAX.gplcl()ｴﾗｰ ERROR:" & Str(Status)
+            ERRORMSG.Text = "U2GPIBAX.gplcl()ｴﾗｰ ERROR:" & Str(Status)
         End If
         ' The form closes whether or not gplcl succeeds.
         Me.Close()
@@ -33,38 +33,38 @@ Friend Class HP3478
         'GPIB初期化
         Status = U2GPIBAX.gpinit(MyGpibAdrs, 0, 0)
         If Status <> 0 Then
-            ERROR_Renamed.Text = "u2gpibax.gpinit()ｴﾗｰ :" & CStr(Status)
+            ERRORMSG.Text = "u2gpibax.gpinit()ｴﾗｰ :" & CStr(Status)
         Else
             'GPIBボードを制御対象にする
             Status = U2GPIBAX.gpcli()
             If Status <> 0 Then
-                ERROR_Renamed.Text = "u2gpibax.gpcli()ｴﾗｰ :" & CStr(Status)
+                ERRORMSG.Text = "u2gpibax.gpcli()ｴﾗｰ :" & CStr(Status)
             Else
                 Status = U2GPIBAX.gpren()
                 If Status <> 0 Then
-                    ERROR_Renamed.Text = "u2gpibax.gpren()ｴﾗｰ :" & CStr(Status)
+                    ERRORMSG.Text = "u2gpibax.gpren()ｴﾗｰ :" & CStr(Status)
 
                 Else
                     'ﾀｲﾑｱｳﾄ設定 (3secに設定)
                     Status = U2GPIBAX.gptmout(3)
                     If Status <> 0 Then
-                        ERROR_Renamed.Text = "u2gpibax.gptmout()ｴﾗｰ :" & CStr(Status)
+                        ERRORMSG.Text = "u2gpibax.gptmout()ｴﾗｰ :" & CStr(Status)
                     Else
                         'デバイスに自動消去命令送信
                         Status = U2GPIBAX.gpclr(GpAdrsBuf)
                         If Status <> 0 Then
-                            ERROR_Renamed.Text = "u2gpibax.gpclr()ｴﾗｰ :" & CStr(Status)
+                            ERRORMSG.Text = "u2gpibax.gpclr()ｴﾗｰ :" & CStr(Status)
                         Else
                             'デバイス機能初期化
                             Status = U2GPIBAX.gpllo()
                             If Status <> 0 Then
-                                ERROR_Renamed.Text = "u2gpibax.gpllo()ｴﾗｰ :" & CStr(Status)
+                                ERRORMSG.Text = "u2gpibax.gpllo()ｴﾗｰ :" & CStr(Status)
                             Else
                                 Status = U2GPIBAX.gpwrt(GpAdrsBuf, "H0KM01")
                                 If Status <> 0 Then
-                                    ERROR_Renamed.Text = "u2gpibax.gpwrt()ｴﾗｰ :" & CStr(Status)
+                                    ERRORMSG.Text = "u2gpibax.gpwrt()ｴﾗｰ :" & CStr(Status)
                                 Else
-                                    ERROR_Renamed.Text = "初期化正常終了"
+                                    ERRORMSG.Text = "初期化正常終了"
                                     ' OK is enabled only after the whole setup chain succeeds.
                                     OK.Enabled = True
                                 End If
@@ -79,27 +79,27 @@ Friend Class HP3478
 
     Private Sub OK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OK.Click
         READVAL.Text = ""
-        SBYTE_Renamed.Text = ""
-        ERROR_Renamed.Text = ""
+        STATUSBYTE.Text = ""
+        ERRORMSG.Text = ""
         'デバイスからSRQが発生するように設定
         Status = U2GPIBAX.gpsrq(0, 1)
         If Status <> 0 Then
-            ERROR_Renamed.Text = "u2gpibax.gpsrq()ｴﾗｰ :" & CStr(Status)
+            ERRORMSG.Text = "u2gpibax.gpsrq()ｴﾗｰ :" & CStr(Status)
             ' If SRQ cannot be enabled, no trigger is sent.
             Exit Sub
         End If
         'デバイスをﾄﾘｶﾞでデータ取り込み
         Status = U2GPIBAX.gptrg(GpAdrsBuf)
         If Status <> 0 Then
-            ERROR_Renamed.Text = "u2gpibax.gptrg()ｴﾗｰ :" & CStr(Status)
+            ERRORMSG.Text = "u2gpibax.gptrg()ｴﾗｰ :" & CStr(Status)
         End If
     End Sub
 
-    Private Sub STOP_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles STOP_Renamed.Click
+    Private Sub STOP_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles STOPSRQ.Click
         'SRQがデバイスから発生するように設定を解除
         Status = U2GPIBAX.gpsrq(0, 0)
         If Status <> 0 Then
-            ERROR_Renamed.Text = "u2gpibax.gpsrq()ｴﾗｰ :" & CStr(Status)
+            ERRORMSG.Text = "u2gpibax.gpsrq()ｴﾗｰ :" & CStr(Status)
         End If
     End Sub
 
@@ -115,7 +115,7 @@ Friend Class HP3478
                 Case 0  '無応答
                     
                 Case 1 'SRQイベント発生
-                    ERROR_Renamed.Text = "SRQイベント発生"
+                    ERRORMSG.Text = "SRQイベント発生"
                     ' This lets the "SRQ event" text repaint before the device reads in Data_Read
                     ' run.
                     System.Windows.Forms.Application.DoEvents()
@@ -124,23 +124,23 @@ Friend Class HP3478
                     U2GPIBAX.gpsrq(0, 0)
                     
                 Case 2 'Waitmaskで設定したSRQ-WaitのTimeoutが発生した時
-                    ERROR_Renamed.Text = "SRQ待ち終了"
+                    ERRORMSG.Text = "SRQ待ち終了"
                    
                 Case 3
-                    ERROR_Renamed.Text = "予期しないエラー"
+                    ERRORMSG.Text = "予期しないエラー"
                     
         End Select
     End Sub
     'ｽﾃｰﾀｽﾊﾞｲﾄ読取 ｱｽｷｰ文字列 読取
     Sub Data_Read()
-        Dim STATE_Renamed(8) As Short
-        Status = U2GPIBAX.gprds(GpAdrsBuf, STATE_Renamed(0)) 'ｽﾃｰﾀｽ ﾊﾞｲﾄ 読取
+        Dim STATE(8) As Short
+        Status = U2GPIBAX.gprds(GpAdrsBuf, STATE(0)) 'ｽﾃｰﾀｽ ﾊﾞｲﾄ 読取
         If Status <> 0 Then
-            ERROR_Renamed.Text = "u2gpibax.gprds()ｴﾗｰ :" & CStr(Status)
+            ERRORMSG.Text = "u2gpibax.gprds()ｴﾗｰ :" & CStr(Status)
             Exit Sub
         End If
         ' The status byte is shown in hex, so 65 displays as "41".
-        SBYTE_Renamed.Text = Hex(STATE_Renamed(0))
+        STATUSBYTE.Text = Hex(STATE(0))
 
         '文字列 読込
         szBuf = New String(Chr(0), 256) '文字列数指定
@@ -148,7 +148,7 @@ Friend Class HP3478
         ' gpred.
         Status = U2GPIBAX.gpred(GpAdrsBuf, szBuf, Len(szBuf))
         If Status <> 0 Then
-            ERROR_Renamed.Text = "u2gpibax.gpred()ｴﾗｰ :" & CStr(Status)
+            ERRORMSG.Text = "u2gpibax.gpred()ｴﾗｰ :" & CStr(Status)
             Exit Sub
         End If
         READVAL.Text = szBuf

@@ -3,14 +3,13 @@ Option Explicit On
 Imports AxU2GPIBAXLib.AxU2GPIBAX
 Imports VB = Microsoft.VisualBasic
 Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
-Imports ComDlg32SAVE = System.Windows.Forms
 Friend Class Infiniium
 	Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Passed to VB6.ShowForm to show the graph window modally.
     ''' </summary>
-    Private Const Modal_Renamed As Short = 1
+    Private Const ShowModal As Short = 1
     Private Const Modeless As Short = 0
 
     Private Sub Infiniium_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -35,7 +34,6 @@ Friend Class Infiniium
     ''' </summary>
     Private Function SendMeasureCommand() As Integer
 
-        Dim ErrorCode As Integer
         Dim Ret As Integer
 
         Ret = U2GPIBAX.gpwrt(GpAdrsBuf, "AUToscale")
@@ -244,7 +242,7 @@ Friend Class Infiniium
             ' Each point is a signed word of two bytes, low byte first, because BYTeorder LSBFirst
             ' was sent before the capture. Bytes 0x10, 0x02 give 528 and 0xF0, 0xFF give -16; with
             ' yRef 0, yInc 0.001 and yOrg 0.5, 528 is (528 - 0) * 0.001 + 0.5 = 1.028 V.
-            wordVolts(wLsdidx) = ((CDbl(BitConverter.ToInt16(New Byte() {wordData(idx), wordData(idx + 1)}, 0)) - yRef) * yInc) + yOrg
+            wordVolts(wLsdidx) = (BitConverter.ToInt16(New Byte() {wordData(idx), wordData(idx + 1)}, 0) - yRef) * yInc + yOrg
             wLsdidx = wLsdidx + 1
         Next
     End Sub
@@ -302,7 +300,7 @@ Friend Class Infiniium
         'フォーム3を表示
         GraphForm.Left = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Left) + VB6.PixelsToTwipsX(Width))
         GraphForm.Top = Top
-        VB6.ShowForm(GraphForm, Modal_Renamed, Me)
+        VB6.ShowForm(GraphForm, ShowModal, Me)
 
     End Sub
 

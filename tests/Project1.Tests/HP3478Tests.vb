@@ -18,7 +18,7 @@ Public Class HP3478Tests
     <Test>
     Public Sub InitSetsTheMeterUpAndEnablesMeasure()
         form.INIT.PerformClick()
-        Assert.That(form.ERROR_Renamed.Text, [Is].EqualTo("初期化正常終了"))
+        Assert.That(form.ERRORMSG.Text, [Is].EqualTo("初期化正常終了"))
         Assert.That(form.OK.Enabled, [Is].True)
     End Sub
 
@@ -27,8 +27,8 @@ Public Class HP3478Tests
         form.INIT.PerformClick()
         form.OK.PerformClick()
         Dialogs.Pump(200)
-        Assert.That(form.ERROR_Renamed.Text, [Is].EqualTo("SRQイベント発生"))
-        Assert.That(form.SBYTE_Renamed.Text, [Is].EqualTo("41"))
+        Assert.That(form.ERRORMSG.Text, [Is].EqualTo("SRQイベント発生"))
+        Assert.That(form.STATUSBYTE.Text, [Is].EqualTo("41"))
         Dim first = form.READVAL.Text
         Assert.That(Val(first), [Is].EqualTo(1.0).Within(0.01))
         ' Two noisy readings can match by chance, so three more are taken.
@@ -45,10 +45,10 @@ Public Class HP3478Tests
     Public Sub StopEndsTheSrqEvents()
         form.INIT.PerformClick()
         form.U2GPIBAX.gpsrq(0, 1)
-        form.STOP_Renamed.PerformClick()
+        form.STOPSRQ.PerformClick()
         form.U2GPIBAX.gptrg("3")
         Dialogs.Pump(200)
-        Assert.That(form.ERROR_Renamed.Text, [Is].EqualTo("初期化正常終了"))
+        Assert.That(form.ERRORMSG.Text, [Is].EqualTo("初期化正常終了"))
         Assert.That(form.READVAL.Text, [Is].Empty)
     End Sub
 
@@ -63,7 +63,7 @@ Public Class HP3478Tests
     Public Sub AnAddressWithNoMeterGivesTheClearError()
         form.GpibAdrs.Text = "8"
         form.INIT.PerformClick()
-        Assert.That(form.ERROR_Renamed.Text, [Is].EqualTo("u2gpibax.gpclr()ｴﾗｰ :2"))
+        Assert.That(form.ERRORMSG.Text, [Is].EqualTo("u2gpibax.gpclr()ｴﾗｰ :2"))
         Assert.That(form.OK.Enabled, [Is].False)
     End Sub
 End Class

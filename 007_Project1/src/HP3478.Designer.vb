@@ -18,9 +18,9 @@
 	Private components As System.ComponentModel.IContainer
 	Public ToolTip1 As System.Windows.Forms.ToolTip
 	Public WithEvents U2GPIBAX As AxU2GPIBAXLib.AxU2GPIBAX
-	Public WithEvents STOP_Renamed As System.Windows.Forms.Button
-	Public WithEvents SBYTE_Renamed As System.Windows.Forms.TextBox
-	Public WithEvents ERROR_Renamed As System.Windows.Forms.TextBox
+	Public WithEvents STOPSRQ As System.Windows.Forms.Button
+	Public WithEvents STATUSBYTE As System.Windows.Forms.TextBox
+	Public WithEvents ERRORMSG As System.Windows.Forms.TextBox
 	Public WithEvents READVAL As System.Windows.Forms.TextBox
 	Public WithEvents Label1 As System.Windows.Forms.Label
 	Public WithEvents Frame1 As System.Windows.Forms.GroupBox
@@ -40,9 +40,9 @@
 		Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(HP3478))
 		Me.ToolTip1 = New System.Windows.Forms.ToolTip(components)
 		Me.U2GPIBAX = New AxU2GPIBAXLib.AxU2GPIBAX
-		Me.STOP_Renamed = New System.Windows.Forms.Button
-		Me.SBYTE_Renamed = New System.Windows.Forms.TextBox
-		Me.ERROR_Renamed = New System.Windows.Forms.TextBox
+		Me.STOPSRQ = New System.Windows.Forms.Button
+		Me.STATUSBYTE = New System.Windows.Forms.TextBox
+		Me.ERRORMSG = New System.Windows.Forms.TextBox
 		Me.Frame1 = New System.Windows.Forms.GroupBox
 		Me.READVAL = New System.Windows.Forms.TextBox
 		Me.Label1 = New System.Windows.Forms.Label
@@ -68,45 +68,45 @@
 		Me.U2GPIBAX.TabIndex = 14
 		Me.U2GPIBAX.Visible = False
 		'
-		'STOP_Renamed
+		'STOPSRQ
 		'
-		Me.STOP_Renamed.BackColor = System.Drawing.SystemColors.Control
-		Me.STOP_Renamed.Cursor = System.Windows.Forms.Cursors.Default
-		Me.STOP_Renamed.ForeColor = System.Drawing.SystemColors.ControlText
-		Me.STOP_Renamed.Location = New System.Drawing.Point(147, 232)
-		Me.STOP_Renamed.Name = "STOP_Renamed"
-		Me.STOP_Renamed.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.STOP_Renamed.Size = New System.Drawing.Size(65, 25)
-		Me.STOP_Renamed.TabIndex = 13
-		Me.STOP_Renamed.Text = "計測停止"
-		Me.STOP_Renamed.UseVisualStyleBackColor = False
+		Me.STOPSRQ.BackColor = System.Drawing.SystemColors.Control
+		Me.STOPSRQ.Cursor = System.Windows.Forms.Cursors.Default
+		Me.STOPSRQ.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.STOPSRQ.Location = New System.Drawing.Point(147, 232)
+		Me.STOPSRQ.Name = "STOPSRQ"
+		Me.STOPSRQ.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.STOPSRQ.Size = New System.Drawing.Size(65, 25)
+		Me.STOPSRQ.TabIndex = 13
+		Me.STOPSRQ.Text = "計測停止"
+		Me.STOPSRQ.UseVisualStyleBackColor = False
 		'
-		'SBYTE_Renamed
+		'STATUSBYTE
 		'
-		Me.SBYTE_Renamed.AcceptsReturn = True
-		Me.SBYTE_Renamed.BackColor = System.Drawing.SystemColors.ScrollBar
-		Me.SBYTE_Renamed.Cursor = System.Windows.Forms.Cursors.IBeam
-		Me.SBYTE_Renamed.ForeColor = System.Drawing.SystemColors.WindowText
-		Me.SBYTE_Renamed.Location = New System.Drawing.Point(216, 104)
-		Me.SBYTE_Renamed.MaxLength = 0
-		Me.SBYTE_Renamed.Name = "SBYTE_Renamed"
-		Me.SBYTE_Renamed.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.SBYTE_Renamed.Size = New System.Drawing.Size(57, 25)
-		Me.SBYTE_Renamed.TabIndex = 11
-		Me.SBYTE_Renamed.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+		Me.STATUSBYTE.AcceptsReturn = True
+		Me.STATUSBYTE.BackColor = System.Drawing.SystemColors.ScrollBar
+		Me.STATUSBYTE.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.STATUSBYTE.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.STATUSBYTE.Location = New System.Drawing.Point(216, 104)
+		Me.STATUSBYTE.MaxLength = 0
+		Me.STATUSBYTE.Name = "STATUSBYTE"
+		Me.STATUSBYTE.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.STATUSBYTE.Size = New System.Drawing.Size(57, 25)
+		Me.STATUSBYTE.TabIndex = 11
+		Me.STATUSBYTE.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
 		'
-		'ERROR_Renamed
+		'ERRORMSG
 		'
-		Me.ERROR_Renamed.AcceptsReturn = True
-		Me.ERROR_Renamed.BackColor = System.Drawing.SystemColors.ScrollBar
-		Me.ERROR_Renamed.Cursor = System.Windows.Forms.Cursors.IBeam
-		Me.ERROR_Renamed.ForeColor = System.Drawing.SystemColors.WindowText
-		Me.ERROR_Renamed.Location = New System.Drawing.Point(8, 208)
-		Me.ERROR_Renamed.MaxLength = 0
-		Me.ERROR_Renamed.Name = "ERROR_Renamed"
-		Me.ERROR_Renamed.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.ERROR_Renamed.Size = New System.Drawing.Size(273, 18)
-		Me.ERROR_Renamed.TabIndex = 10
+		Me.ERRORMSG.AcceptsReturn = True
+		Me.ERRORMSG.BackColor = System.Drawing.SystemColors.ScrollBar
+		Me.ERRORMSG.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.ERRORMSG.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.ERRORMSG.Location = New System.Drawing.Point(8, 208)
+		Me.ERRORMSG.MaxLength = 0
+		Me.ERRORMSG.Name = "ERRORMSG"
+		Me.ERRORMSG.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.ERRORMSG.Size = New System.Drawing.Size(273, 18)
+		Me.ERRORMSG.TabIndex = 10
 		'
 		'Frame1
 		'
@@ -260,9 +260,9 @@
 		Me.BackColor = System.Drawing.SystemColors.Control
 		Me.ClientSize = New System.Drawing.Size(286, 263)
 		Me.Controls.Add(Me.U2GPIBAX)
-		Me.Controls.Add(Me.STOP_Renamed)
-		Me.Controls.Add(Me.SBYTE_Renamed)
-		Me.Controls.Add(Me.ERROR_Renamed)
+		Me.Controls.Add(Me.STOPSRQ)
+		Me.Controls.Add(Me.STATUSBYTE)
+		Me.Controls.Add(Me.ERRORMSG)
 		Me.Controls.Add(Me.Frame1)
 		Me.Controls.Add(Me.End3478)
 		Me.Controls.Add(Me.OK)
