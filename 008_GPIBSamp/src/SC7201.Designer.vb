@@ -17,7 +17,7 @@
 	Public WithEvents SC7201Timer As System.Windows.Forms.Timer
 	Public WithEvents TIME As System.Windows.Forms.ComboBox
 	Public WithEvents RANGE As System.Windows.Forms.ComboBox
-	Public WithEvents RESET_Renamed As System.Windows.Forms.Button
+	Public WithEvents RESET As System.Windows.Forms.Button
 	Public WithEvents DIFF As System.Windows.Forms.Button
 	Public WithEvents ManualOPEN As System.Windows.Forms.Button
 	Public WithEvents CHECK As System.Windows.Forms.Button
@@ -40,7 +40,7 @@
 		Me.SC7201Timer = New System.Windows.Forms.Timer(components)
 		Me.TIME = New System.Windows.Forms.ComboBox
 		Me.RANGE = New System.Windows.Forms.ComboBox
-		Me.RESET_Renamed = New System.Windows.Forms.Button
+		Me.RESET = New System.Windows.Forms.Button
 		Me.DIFF = New System.Windows.Forms.Button
 		Me.ManualOPEN = New System.Windows.Forms.Button
 		Me.CHECK = New System.Windows.Forms.Button
@@ -131,20 +131,20 @@
 		Me.RANGE.TabStop = True
 		Me.RANGE.Visible = True
 		Me.RANGE.Name = "RANGE"
-		Me.RESET_Renamed.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-		Me.CancelButton = Me.RESET_Renamed
-		Me.RESET_Renamed.Text = "RESET"
-		Me.RESET_Renamed.Size = New System.Drawing.Size(65, 25)
-		Me.RESET_Renamed.Location = New System.Drawing.Point(216, 160)
-		Me.RESET_Renamed.TabIndex = 9
-		Me.RESET_Renamed.BackColor = System.Drawing.SystemColors.Control
-		Me.RESET_Renamed.CausesValidation = True
-		Me.RESET_Renamed.Enabled = True
-		Me.RESET_Renamed.ForeColor = System.Drawing.SystemColors.ControlText
-		Me.RESET_Renamed.Cursor = System.Windows.Forms.Cursors.Default
-		Me.RESET_Renamed.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.RESET_Renamed.TabStop = True
-		Me.RESET_Renamed.Name = "RESET_Renamed"
+		Me.RESET.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+		Me.CancelButton = Me.RESET
+		Me.RESET.Text = "RESET"
+		Me.RESET.Size = New System.Drawing.Size(65, 25)
+		Me.RESET.Location = New System.Drawing.Point(216, 160)
+		Me.RESET.TabIndex = 9
+		Me.RESET.BackColor = System.Drawing.SystemColors.Control
+		Me.RESET.CausesValidation = True
+		Me.RESET.Enabled = True
+		Me.RESET.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.RESET.Cursor = System.Windows.Forms.Cursors.Default
+		Me.RESET.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.RESET.TabStop = True
+		Me.RESET.Name = "RESET"
 		Me.DIFF.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
 		Me.DIFF.Text = "DIFF"
 		Me.DIFF.Size = New System.Drawing.Size(65, 25)
@@ -301,7 +301,7 @@
 		Me.Controls.Add(U2GPIBAX)
 		Me.Controls.Add(TIME)
 		Me.Controls.Add(RANGE)
-		Me.Controls.Add(RESET_Renamed)
+		Me.Controls.Add(RESET)
 		Me.Controls.Add(DIFF)
 		Me.Controls.Add(ManualOPEN)
 		Me.Controls.Add(CHECK)

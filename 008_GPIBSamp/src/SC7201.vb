@@ -36,7 +36,7 @@ Friend Class SC7201
         ManualOPEN.Enabled = False
         TIME.Enabled = False
         DIFF.Enabled = False
-        RESET_Renamed.Enabled = False
+        RESET.Enabled = False
 
 
         CheckFlag = 0
@@ -235,7 +235,7 @@ Friend Class SC7201
         End If
     End Sub
 
-    Private Sub RESET_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RESET_Renamed.Click
+    Private Sub RESET_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RESET.Click
         SC7201Timer.Enabled = False
 
 
@@ -324,7 +324,7 @@ Friend Class SC7201
             RANGE.Enabled = True
             TIME.Enabled = True
             DIFF.Enabled = True
-            RESET_Renamed.Enabled = True
+            RESET.Enabled = True
         End If
 
     End Sub

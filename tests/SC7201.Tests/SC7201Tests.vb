@@ -42,7 +42,7 @@ Public Class SC7201Tests
     Public Sub InitShowsTheAdapterAddressAndPollsFrequencyA()
         Assert.That(form.MyAdrs.Text, [Is].EqualTo("1"))
         Assert.That(Shown(), [Is].EqualTo(1234567.0).Within(100))
-        Assert.That(form.DIFF.Enabled And form.CHECK.Enabled And form.RESET_Renamed.Enabled, [Is].True)
+        Assert.That(form.DIFF.Enabled And form.CHECK.Enabled And form.RESET.Enabled, [Is].True)
     End Sub
 
     <Test>
@@ -90,14 +90,14 @@ Public Class SC7201Tests
 
     <Test>
     Public Sub ResetWithoutDiffStopsPolling()
-        form.RESET_Renamed.PerformClick()
+        form.RESET.PerformClick()
         Assert.That(form.SC7201Timer.Enabled, [Is].False)
     End Sub
 
     <Test>
     Public Sub ResetInDiffTakesANewReferenceAndPollsOn()
         form.DIFF.PerformClick()
-        form.RESET_Renamed.PerformClick()
+        form.RESET.PerformClick()
         Assert.That(Shown(), [Is].EqualTo(0).Within(100))
         Assert.That(form.SC7201Timer.Enabled, [Is].True)
     End Sub
