@@ -42,8 +42,6 @@ Friend Class Form1
 	Private Sub CH1OFF_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CH1OFF.Click
 		Dim rc As Short
 
-		TxBuf = New String(Chr(0), 256)
-
 		'アドレス指定命令　データ送信
 		TxBuf = ":OUT1:OUTP OFF"
 
@@ -165,8 +163,6 @@ Friend Class Form1
 
 	Private Sub CH2OFF_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CH2OFF.Click
 		Dim rc As Short
-
-		TxBuf = New String(Chr(0), 256)
 
 		'アドレス指定命令　データ送信
 		TxBuf = ":OUT2:OUTP OFF"
@@ -366,7 +362,6 @@ Friend Class Form1
 	Private Sub SelfTest_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SelfTest.Click
 		Dim rc As Short
 
-		TxBuf = New String(Chr(0), 256)
 		RxBuf = New String(Chr(0), 256)
 
 		TxBuf = "*TST?"
