@@ -88,7 +88,6 @@ Friend Class R6552
             MsgBox(Msg, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "GPIB")
             Exit Sub
         End If
-        Counter.Text = ""
         Counter.Text = szBuf
 
     End Sub
