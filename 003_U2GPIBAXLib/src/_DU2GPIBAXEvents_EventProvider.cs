@@ -34,10 +34,10 @@ namespace U2GPIBAXLib
 
         private void Init()
         {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint pCP = null;
-            Guid tmp = new Guid(new byte[] { 0xde, 0x0a, 0xff, 0xf2, 0xe5, 0x2e, 0x13, 0x4a, 0x8a, 0x48, 0xa4, 0xf3, 0x07, 0xcb, 0x9a, 0xae });
-            m_ConnectionPointContainer.FindConnectionPoint(ref tmp, out pCP);
-            this.m_ConnectionPoint = pCP;
+            System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint = null;
+            Guid eventsGuid = new Guid("F2FF0ADE-2EE5-4A13-8A48-A4F307CB9AAE");
+            m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
+            this.m_ConnectionPoint = connectionPoint;
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 
@@ -51,14 +51,14 @@ namespace U2GPIBAXLib
                 {
                     this.Init();
                 }
-                _DU2GPIBAXEvents_SinkHelper _OnEventMsgSinkHelper = new _DU2GPIBAXEvents_SinkHelper();
-                int dw = 0;
+                _DU2GPIBAXEvents_SinkHelper sinkHelper = new _DU2GPIBAXEvents_SinkHelper();
+                int cookie = 0;
                 // Each handler gets its own sink and Advise cookie, and the cookie is kept so
                 // remove_OnEventMsg can Unadvise exactly that sink.
-                this.m_ConnectionPoint.Advise(_OnEventMsgSinkHelper, out dw);
-                _OnEventMsgSinkHelper.m_dwCookie = dw;
-                _OnEventMsgSinkHelper.m_OnEventMsgDelegate = value;
-                this.m_aEventSinkHelpers.Add(_OnEventMsgSinkHelper);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
+                sinkHelper.m_dwCookie = cookie;
+                sinkHelper.m_OnEventMsgDelegate = value;
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
         }
 
@@ -70,21 +70,16 @@ namespace U2GPIBAXLib
                 // nothing.
                 if (this.m_aEventSinkHelpers != null)
                 {
-                    int index = 0;
                     int count = this.m_aEventSinkHelpers.Count;
-                    if (0 >= count)
+                    for (int index = 0; index < count; index++)
                     {
-                        return;
-                    }
-                    do
-                    {
-                        _DU2GPIBAXEvents_SinkHelper _OnEventMsgSinkHelper = (_DU2GPIBAXEvents_SinkHelper) this.m_aEventSinkHelpers[index];
+                        _DU2GPIBAXEvents_SinkHelper sinkHelper = (_DU2GPIBAXEvents_SinkHelper) this.m_aEventSinkHelpers[index];
                         // Only the first sink whose delegate equals value is removed, so a handler
                         // added twice needs two removals.
-                        if ((_OnEventMsgSinkHelper.m_OnEventMsgDelegate != null) && _OnEventMsgSinkHelper.m_OnEventMsgDelegate.Equals(value))
+                        if ((sinkHelper.m_OnEventMsgDelegate != null) && sinkHelper.m_OnEventMsgDelegate.Equals(value))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(index);
-                            this.m_ConnectionPoint.Unadvise(_OnEventMsgSinkHelper.m_dwCookie);
+                            this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
                             // count was read before RemoveAt, so 1 here means the last sink is
                             // gone. The connection point is released and both fields are reset so
                             // the next add runs Init again.
@@ -96,9 +91,7 @@ namespace U2GPIBAXLib
                             }
                             return;
                         }
-                        index++;
                     }
-                    while (index < count);
                 }
             }
         }
