@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports AxU2GPIBAXLib.AxU2GPIBAX
 Imports VB = Microsoft.VisualBasic
 Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 Friend Class Infiniium
@@ -143,7 +142,6 @@ Friend Class Infiniium
 
         Dim Cmd As String
         Dim Buf As String
-        Dim BufLen As Integer
         Dim i As Integer
         Dim Nbuf(64) As Short
         Dim ErrorCode As Integer
