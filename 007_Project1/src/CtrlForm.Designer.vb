@@ -23,8 +23,8 @@ Partial Class CtrlForm
     Public WithEvents U2GPIBAX As AxU2GPIBAXLib.AxU2GPIBAX
     Public WithEvents ComdInit As System.Windows.Forms.Button
     Public WithEvents TextSinMag As System.Windows.Forms.TextBox
-    Public WithEvents TextSinFreq As System.Windows.Forms.TextBox
-    Public WithEvents TextSampFreq As System.Windows.Forms.TextBox
+    Public WithEvents TextSinPeriod As System.Windows.Forms.TextBox
+    Public WithEvents TextSampPeriod As System.Windows.Forms.TextBox
     Public WithEvents Label14 As System.Windows.Forms.Label
     Public WithEvents Label13 As System.Windows.Forms.Label
     Public WithEvents Label10 As System.Windows.Forms.Label
@@ -64,8 +64,8 @@ Partial Class CtrlForm
         Me.ComdInit = New System.Windows.Forms.Button()
         Me.Frame3 = New System.Windows.Forms.GroupBox()
         Me.TextSinMag = New System.Windows.Forms.TextBox()
-        Me.TextSinFreq = New System.Windows.Forms.TextBox()
-        Me.TextSampFreq = New System.Windows.Forms.TextBox()
+        Me.TextSinPeriod = New System.Windows.Forms.TextBox()
+        Me.TextSampPeriod = New System.Windows.Forms.TextBox()
         Me.Label14 = New System.Windows.Forms.Label()
         Me.Label13 = New System.Windows.Forms.Label()
         Me.Label10 = New System.Windows.Forms.Label()
@@ -127,8 +127,8 @@ Partial Class CtrlForm
         '
         Me.Frame3.BackColor = System.Drawing.SystemColors.Control
         Me.Frame3.Controls.Add(Me.TextSinMag)
-        Me.Frame3.Controls.Add(Me.TextSinFreq)
-        Me.Frame3.Controls.Add(Me.TextSampFreq)
+        Me.Frame3.Controls.Add(Me.TextSinPeriod)
+        Me.Frame3.Controls.Add(Me.TextSampPeriod)
         Me.Frame3.Controls.Add(Me.Label14)
         Me.Frame3.Controls.Add(Me.Label13)
         Me.Frame3.Controls.Add(Me.Label10)
@@ -160,33 +160,33 @@ Partial Class CtrlForm
         Me.TextSinMag.TabIndex = 22
         Me.TextSinMag.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'TextSinFreq
+        'TextSinPeriod
         '
-        Me.TextSinFreq.AcceptsReturn = True
-        Me.TextSinFreq.BackColor = System.Drawing.SystemColors.Window
-        Me.TextSinFreq.Cursor = System.Windows.Forms.Cursors.IBeam
-        Me.TextSinFreq.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.TextSinFreq.Location = New System.Drawing.Point(90, 62)
-        Me.TextSinFreq.MaxLength = 5
-        Me.TextSinFreq.Name = "TextSinFreq"
-        Me.TextSinFreq.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.TextSinFreq.Size = New System.Drawing.Size(61, 19)
-        Me.TextSinFreq.TabIndex = 21
-        Me.TextSinFreq.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.TextSinPeriod.AcceptsReturn = True
+        Me.TextSinPeriod.BackColor = System.Drawing.SystemColors.Window
+        Me.TextSinPeriod.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.TextSinPeriod.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.TextSinPeriod.Location = New System.Drawing.Point(90, 62)
+        Me.TextSinPeriod.MaxLength = 5
+        Me.TextSinPeriod.Name = "TextSinPeriod"
+        Me.TextSinPeriod.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.TextSinPeriod.Size = New System.Drawing.Size(61, 19)
+        Me.TextSinPeriod.TabIndex = 21
+        Me.TextSinPeriod.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'TextSampFreq
+        'TextSampPeriod
         '
-        Me.TextSampFreq.AcceptsReturn = True
-        Me.TextSampFreq.BackColor = System.Drawing.SystemColors.Window
-        Me.TextSampFreq.Cursor = System.Windows.Forms.Cursors.IBeam
-        Me.TextSampFreq.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.TextSampFreq.Location = New System.Drawing.Point(90, 96)
-        Me.TextSampFreq.MaxLength = 5
-        Me.TextSampFreq.Name = "TextSampFreq"
-        Me.TextSampFreq.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.TextSampFreq.Size = New System.Drawing.Size(61, 19)
-        Me.TextSampFreq.TabIndex = 20
-        Me.TextSampFreq.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.TextSampPeriod.AcceptsReturn = True
+        Me.TextSampPeriod.BackColor = System.Drawing.SystemColors.Window
+        Me.TextSampPeriod.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.TextSampPeriod.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.TextSampPeriod.Location = New System.Drawing.Point(90, 96)
+        Me.TextSampPeriod.MaxLength = 5
+        Me.TextSampPeriod.Name = "TextSampPeriod"
+        Me.TextSampPeriod.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.TextSampPeriod.Size = New System.Drawing.Size(61, 19)
+        Me.TextSampPeriod.TabIndex = 20
+        Me.TextSampPeriod.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'Label14
         '

@@ -7,14 +7,13 @@ Partial Class CtrlForm
     '----------Private変数-------------------------
     Dim Msg As String   'Sprintf()関数代用変数
     ''' <summary>
-    ''' Holds a period in seconds, not a frequency; it is the time step between program points.
+    ''' Seconds: the time step between program points.
     ''' </summary>
-    Dim SampFreq As Double  'サンプリング周期
+    Dim SampPeriod As Double  'サンプリング周期
     ''' <summary>
-    ''' Also a period in seconds: the length of one sine cycle, used as 1 / SinFreq in the sine
-    ''' argument.
+    ''' Seconds: the length of one sine cycle.
     ''' </summary>
-    Dim SinFreq As Double   '正弦波の周波数
+    Dim SinPeriod As Double   '正弦波の周期
     Dim SinMag As Double    '正弦波の振幅
     '----------------------------------------------------
 
@@ -59,8 +58,8 @@ Partial Class CtrlForm
         ' These defaults pass GetCtrlParam at its edge: 25 s / 0.5 s gives exactly the 50-point
         ' maximum.
         TextOtherGpAdrs.Text = "1"
-        TextSampFreq.Text = "0.5"
-        TextSinFreq.Text = "25"
+        TextSampPeriod.Text = "0.5"
+        TextSinPeriod.Text = "25"
         TextSinMag.Text = "10"
     End Sub
     '-----------------------------------------------------
@@ -239,10 +238,10 @@ Partial Class CtrlForm
         '正弦波周期＞計測上限／ｻﾝﾌﾟﾘｸﾞ周期
         '0.5秒＜正弦波周期＜10000/0.5
 
-        SinFreq = Val(TextSinFreq.Text)
+        SinPeriod = Val(TextSinPeriod.Text)
         ' Period in seconds: 1 is allowed, 3600 is not. Non-numeric text reads as 0 and is
         ' rejected.
-        If (SinFreq >= 3600.0) Or (SinFreq < 1.0) Then
+        If (SinPeriod >= 3600.0) Or (SinPeriod < 1.0) Then
             Msg = "正弦波周期は(1.0, 3600.0)以内に設定して下さい!"
             GoTo GetCtrlParamErrExit
         End If
@@ -251,16 +250,16 @@ Partial Class CtrlForm
         'ｻﾝﾌﾟﾘﾝｸﾞ周期は0.5＜2.50*50 秒
         '(1/1365)*50<SAMPLING PERIOD<1/2
         '(0.000732,0.5)
-        SampFreq = Val(TextSampFreq.Text)
+        SampPeriod = Val(TextSampPeriod.Text)
         'ｻﾝﾌﾟﾘﾝｸﾞ周期 ≧ 0.5秒
-        If (SampFreq < 0.5) Then
+        If (SampPeriod < 0.5) Then
             ' Empty or non-numeric text reads as 0 and lands here.
             Msg = "ｻﾝﾌﾟﾘﾝｸﾞ周期は0.5秒以上に設定して下さい!"
             GoTo GetCtrlParamErrExit
         End If
         'ｻﾝﾌﾟﾘﾝｸﾞ周期 ≦上波1周期/50
-        If (SampFreq > 0.5 * SinFreq) Or (SinFreq > 50.0 * SampFreq) Then
-            ' Reached when SinFreq / SampFreq, the number of program points, falls outside 2 to
+        If (SampPeriod > 0.5 * SinPeriod) Or (SinPeriod > 50.0 * SampPeriod) Then
+            ' Reached when SinPeriod / SampPeriod, the number of program points, falls outside 2 to
             ' 50; e.g. 25 / 0.5 = 50 passes, 30 / 0.5 = 60 fails.
             Msg = "ｻﾝﾌﾟﾘﾝｸﾞ周期は正弦波周期の(1/50, 1/2)以内に設定して下さい!"
             GoTo GetCtrlParamErrExit
@@ -348,8 +347,8 @@ InitGpMachineError:
         Dim OutPutVal As New VB6.FixedLengthString(16)
         Dim Status As Integer
 
-        ' With SampFreq 0.5 this builds "PI0.500000", padded with spaces to 32 characters.
-        RDstr.Value = VB6.Format(SampFreq, "0.000000")
+        ' With SampPeriod 0.5 this builds "PI0.500000", padded with spaces to 32 characters.
+        RDstr.Value = VB6.Format(SampPeriod, "0.000000")
         RDstr.Value = ("PI" & RDstr.Value)
         '--------------プログラム作成開始------------
         Status = U2GPIBAX.gpwrt(GpAdrsBuf, "PRS") '横河7651にプログラム設定開始コマンド送信
@@ -363,11 +362,11 @@ InitGpMachineError:
 
         ' Validation keeps this between 2 and 50. A fractional ratio is cut by the loop: 25 / 0.7
         ' = 35.71 runs i from 0 to 34, 35 points.
-        PrgNum = SinFreq / SampFreq
+        PrgNum = SinPeriod / SampPeriod
         For i = 0 To PrgNum - 1
             ' Angle is 2π × elapsed time / period; with defaults, i = 12 gives t = 6 s and 10 ×
             ' sin(2π × 0.24) ≈ 9.98 V.
-            OutVal = SinMag * Sin(6.283185307 * (1.0 / SinFreq) * (i * SampFreq))
+            OutVal = SinMag * Sin(6.283185307 * (1.0 / SinPeriod) * (i * SampPeriod))
             ' "0.000000" would turn 10 into "10.000000"; this pattern gives "10.00000", the same
             ' eight characters as "9.980267".
             If OutVal = 10.0 Then

@@ -95,7 +95,7 @@ Friend Class HP3478
         End If
     End Sub
 
-    Private Sub STOP_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles STOPSRQ.Click
+    Private Sub STOPSRQ_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles STOPSRQ.Click
         'SRQがデバイスから発生するように設定を解除
         Status = U2GPIBAX.gpsrq(0, 0)
         If Status <> 0 Then

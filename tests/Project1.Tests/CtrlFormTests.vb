@@ -19,9 +19,9 @@ Public Class CtrlFormTests
 
     <TestCase("TextMyGpAdrs", "31", "GPIBｱﾄﾞﾚｽは 30より小さく設定して下さい！")>
     <TestCase("TextMyGpAdrs", "9", "GPIBｱﾄﾞﾚｽは重複しないように設定して下さい！")>
-    <TestCase("TextSinFreq", "3600", "正弦波周期は(1.0, 3600.0)以内に設定して下さい!")>
-    <TestCase("TextSampFreq", "0.4", "ｻﾝﾌﾟﾘﾝｸﾞ周期は0.5秒以上に設定して下さい!")>
-    <TestCase("TextSinFreq", "30", "ｻﾝﾌﾟﾘﾝｸﾞ周期は正弦波周期の(1/50, 1/2)以内に設定して下さい!")>
+    <TestCase("TextSinPeriod", "3600", "正弦波周期は(1.0, 3600.0)以内に設定して下さい!")>
+    <TestCase("TextSampPeriod", "0.4", "ｻﾝﾌﾟﾘﾝｸﾞ周期は0.5秒以上に設定して下さい!")>
+    <TestCase("TextSinPeriod", "30", "ｻﾝﾌﾟﾘﾝｸﾞ周期は正弦波周期の(1/50, 1/2)以内に設定して下さい!")>
     <TestCase("TextSinMag", "11", "正弦波の振幅は(0, 10)以内に設定して下さい!")>
     Public Sub InitChecksEachInputWithItsMessage(box As String, value As String, message As String)
         form.Controls.Find(box, True)(0).Text = value
