@@ -235,7 +235,7 @@ Friend Class SC7201
         End If
     End Sub
 
-    Private Sub RESET_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RESET.Click
+    Private Sub RESET_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RESET.Click
         SC7201Timer.Enabled = False
 
 
